@@ -1,0 +1,87 @@
+Imports System.ComponentModel
+
+
+<Designer(GetType(ScrollControlDesigner)), ToolboxBitmap(GetType(System.Windows.Forms.VScrollBar))> _
+Public Class ScrollControlBar
+    <Browsable(True), Description("This hides all the child controls when resizing and lets you know the total height each child needs. Adjust your design then turn back on to fine tune it.")> Property ProgrammingMode As Boolean
+        Get
+            Return pm
+        End Get
+        Set(ByVal value As Boolean)
+            pm = value
+            MyInit()
+        End Set
+    End Property
+
+    Dim pm As Boolean = False
+    Dim tw, th As Integer
+    Dim ctrl As Control
+    Dim cvsh As Integer
+    Dim cvsw As Integer
+    Dim alc As Integer
+    Dim aw As Integer
+    Dim ah As Integer
+
+
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public ReadOnly Property AvailableWidth As Integer
+        Get
+            Return aw
+        End Get
+
+    End Property
+
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public ReadOnly Property AvailableHeight As Integer
+        Get
+
+            Return ah
+        End Get
+
+    End Property
+
+
+    ''' <summary>
+    ''' Recomputes AvailableWidth and AvailableHeight from the children of ctrl; ctrl must reference
+    ''' the container first, since its Width is read.
+    ''' </summary>
+    Public Sub MyInit()
+        ' Totals restart at zero so repeated calls do not pile up.
+        alc = 0
+        ah = 0
+        aw = 0
+        tw = 0
+        th = 0
+        cvsw = ctrl.Width
+        If pm = True Then
+            'see what controls need what
+            For Each ctrl In ctrl.Controls
+
+                ' Example: children 30 and 40 high, stacked at 0 and 30, give 30-0+10 = 40, then
+                ' 70-30+10 = 50.
+                ah = Math.Max(ah, ctrl.Bottom - alc + 10)
+                aw = Math.Max(aw, ctrl.Width) + 16
+                alc += ctrl.Height
+                ctrl.Visible = False
+            Next
+        Else
+            'size them all like they show at runtime
+            ah = 0
+            aw = 0
+            alc = 0
+
+            ' The loop reuses ctrl, so afterwards it holds the last child rather than the
+            ' container.
+            For Each ctrl In ctrl.Controls
+                ctrl.Top -= Me.VerticalScroll.Value
+
+
+                ah = Math.Max(ah, ctrl.Bottom - alc + 10)
+                aw = Math.Max(aw, ctrl.Width) + BorderWidth + 2 + ShadowWidth
+                alc += ctrl.Height
+                ctrl.Visible = True
+            Next
+        End If
+    End Sub
+
+End Class
