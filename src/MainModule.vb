@@ -589,7 +589,7 @@ Module MainModule
     Public mTasks As resStudentTasks
     Public mTokenKeyStatus As resTokenKey
 
-    Public serverURL As String = "http://server.example/"
+    Public serverURL As String = If(Environment.GetEnvironmentVariable("OBTAVIO_SERVER_URL"), "http://server.example/")
     Public loginPagesURLRoot As String = "api/json.asp?m_c=engsis&lang=tr"
     Public loginPagesURL As String = loginPagesURLRoot
     Public loginURLparameter As String = "?c=test"
@@ -625,5 +625,23 @@ Module MainModule
                 MsgBox("HTTP Error : " & vbNewLine & serverURL & loginPagesURL & vbNewLine & mResult.postData)
         End Select
         Return result
+    End Function
+    ''' <summary>
+    ''' Posts mRequest as JSON to the login pages and reads the answer as T. A web error is shown the
+    ''' way checkTokenKey shows it and gives Nothing.
+    ''' </summary>
+    Public Function postRequest(Of T)(ByVal mRequest As Object) As T
+        Dim mResult As resWebRequest = wRequest(serverURL & loginPagesURL, "POST", "application/json; encoding='utf-8'", JsonConvert.SerializeObject(mRequest))
+        Select Case mResult.statusCode
+            Case "200"
+                Return JsonConvert.DeserializeObject(Of T)(mResult.postData)
+            Case "1001"
+                MsgBox("Web WebException : " & vbNewLine & mResult.postData)
+            Case "1002"
+                MsgBox("Exception : " & vbNewLine & mResult.postData)
+            Case Else
+                MsgBox("HTTP Error : " & vbNewLine & serverURL & loginPagesURL & vbNewLine & mResult.postData)
+        End Select
+        Return Nothing
     End Function
 End Module

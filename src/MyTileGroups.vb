@@ -101,3 +101,42 @@ Class MyTileGroupExtended
     End Sub
 
 End Class
+
+''' <summary>
+''' A tile group that MyTileGroup and MyTileGroupExtended build on.
+''' </summary>
+Class TileGroup
+    Inherits Group
+End Class
+
+''' <summary>
+''' A tile holding its content in Main, placed by MyTileGroup.MyInit at its Margins.
+''' </summary>
+Class MyTile
+    Inherits Tile
+
+    Public ReadOnly Property Main As New TileMain
+    Public ReadOnly Property Margins As New TileMargins
+
+    Public Sub New()
+        Controls.Add(Main)
+    End Sub
+
+    Public Class TileMain
+        Inherits Panel
+
+        ''' <summary>
+        ''' The size the content needs.
+        ''' </summary>
+        Public ReadOnly Property ActualSize As Size
+            Get
+                Return PreferredSize
+            End Get
+        End Property
+    End Class
+
+    Public Class TileMargins
+        Public Property Near As Integer
+        Public Property Far As Integer
+    End Class
+End Class
