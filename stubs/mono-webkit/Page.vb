@@ -104,7 +104,7 @@ Namespace Mono.WebKit
         End Property
     End Class
 
-    ''' <summary>The INavigation member used: Go(url), which shows a local file's text or a blank page.</summary>
+    ''' <summary>The INavigation members used: Go(url), which shows a local file's text or a blank page, and Reload.</summary>
     Public Class Navigator
         Private ReadOnly mPage As Page
 
@@ -124,6 +124,13 @@ Namespace Mono.WebKit
             Dim text = Page.Blank
             If File.Exists(path) Then text = File.ReadAllText(path)
             mPage.Show(text, If(address Is Nothing, "about:blank", address.AbsoluteUri))
+        End Sub
+
+        ''' <summary>
+        ''' Mono reloads when a browser is shown or hidden; the page stays as it is and, as a
+        ''' refresh does, completes no new load.
+        ''' </summary>
+        Public Sub Reload(options As ReloadOption)
         End Sub
     End Class
 

@@ -112,6 +112,9 @@ Namespace Mono.WebKit
         ''' DocumentText can be reached through it right away.
         ''' </summary>
         Public Sub add_LoadFinished(handler As LoadFinishedEventHandler)
+            ' Calls through the proxy fail on the finalizer thread, so the WebBrowser that
+            ' subscribes is never finalized: a browser that is not disposed is simply left.
+            If TypeOf handler?.Target Is System.Windows.Forms.Control Then GC.SuppressFinalize(handler.Target)
             mLoadFinished = CType([Delegate].Combine(mLoadFinished, handler), LoadFinishedEventHandler)
             handler?.Invoke(Self, New LoadFinishedEventArgs(mPage.Url))
         End Sub
