@@ -26,18 +26,20 @@ Public Class LoginTests
         Session.Run(Sub()
                         Session.SignedIn()
                         Dim signedIn As ObtaVio.MainModule.resLogin = ObtaVio.MainModule.mLoginInfo
-                        Dim login As ObtaVio.Login = Session.Forms.Login
                         ObtaVio.MainModule.mLoginInfo = Nothing
-                        Try
-                            login.txtSifre.Text = "yanlis"
-                            login.btnGiris.PerformClick()
-                            Assert.Null(ObtaVio.MainModule.mLoginInfo)
-                            Assert.Contains("hatalı", login.lbStatus.Text)
-                            Assert.True(login.btnGiris.Enabled)
-                        Finally
-                            ObtaVio.MainModule.mLoginInfo = signedIn
-                            login.txtSifre.Text = Session.Password
-                        End Try
+                        Using login As New ObtaVio.Login
+                            Try
+                                login.Show()
+                                login.txtKullaniciAdi.Text = Session.UserName
+                                login.txtSifre.Text = "yanlis"
+                                login.btnGiris.PerformClick()
+                                Assert.Null(ObtaVio.MainModule.mLoginInfo)
+                                Assert.Contains("hatalı", login.lbStatus.Text)
+                                Assert.True(login.btnGiris.Enabled)
+                            Finally
+                                ObtaVio.MainModule.mLoginInfo = signedIn
+                            End Try
+                        End Using
                     End Sub)
     End Sub
 

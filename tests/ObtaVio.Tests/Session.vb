@@ -106,3 +106,78 @@ Friend Module Session
         Return texts
     End Function
 End Module
+
+''' <summary>
+''' Clicks and private parts of the program's forms, reached the way a user's input reaches them.
+''' </summary>
+Friend Module Ui
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+
+    ''' <summary>
+    ''' A form's member by name, private ones included (designer controls are properties).
+    ''' </summary>
+    Friend Function Part(ByVal owner As Object, ByVal name As String) As Object
+        Dim t As Type = owner.GetType()
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, Hidden Or Reflection.BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(owner)
+            Dim f = t.GetField(name, Hidden Or Reflection.BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(owner)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(owner.GetType().Name, name)
+    End Function
+
+    Friend Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, Hidden, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
+    End Sub
+
+    Friend Sub Click(ByVal target As Control)
+        Raise(target, "OnClick", EventArgs.Empty)
+        Application.DoEvents()
+    End Sub
+
+    Friend Sub ClickLink(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Hidden).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    ''' <summary>
+    ''' Presses the mouse on the middle of a grid cell.
+    ''' </summary>
+    Friend Sub ClickCell(ByVal grid As C1.Win.C1FlexGrid.C1FlexGrid, ByVal row As Integer, ByVal col As Integer)
+        Dim r As Drawing.Rectangle = grid.GetCellRect(row, col)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.Left + r.Width \ 2, r.Top + r.Height \ 2, 0)
+        Raise(grid, "OnMouseDown", e)
+        Raise(grid, "OnMouseUp", e)
+        Application.DoEvents()
+    End Sub
+
+    Friend ReadOnly Property MainForm As ObtaVio.MainForm
+        Get
+            Return Session.Forms.MainForm
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' From whatever MainForm shows, goes back to the levels and opens a level and its lesson.
+    ''' </summary>
+    Friend Sub OpenLesson(ByVal level As Integer, ByVal lesson As Integer)
+        Session.SignedIn()
+        ClickLink(MainForm.linkLevels)
+        Click(MainForm.grpLevels.Tiles(level - 1))
+        Click(MainForm.grpSessions.Tiles(lesson - 1))
+        Assert.True(MainForm.grpTasks.Visible)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a task tile and waits for its screen to show.
+    ''' </summary>
+    Friend Function OpenTask(Of T As Form)(ByVal tile As C1.Win.C1Tile.Tile) As T
+        Click(tile)
+        Dim screen As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+        Assert.NotNull(screen)
+        Assert.True(WaitFor(Function() screen.Visible))
+        Assert.False(MainForm.Visible)
+        Return screen
+    End Function
+End Module
