@@ -34,8 +34,8 @@ Namespace Mono.WebKit
 
         ''' <summary>
         ''' Finds the content of the element with this id: the id may be quoted with " or ' or not
-        ''' at all, and the content ends at the matching closing tag of the same name (or is empty
-        ''' when there is none).
+        ''' at all, and the content ends at the matching closing tag of the same name (or at the end
+        ''' of the body when there is none).
         ''' </summary>
         Friend Function FindContent(id As String, ByRef start As Integer, ByRef length As Integer) As Boolean
             Dim q = Regex.Escape(id)
@@ -44,6 +44,9 @@ Namespace Mono.WebKit
             start = open.Index + open.Length
             length = 0
             If open.Groups(2).Value = "/" Then Return True
+            ' An element left open ends where the body ends, as a browser closes it.
+            Dim bodyEnd = Html.IndexOf("</body>", start, StringComparison.OrdinalIgnoreCase)
+            length = If(bodyEnd < 0, Html.Length, bodyEnd) - start
             Dim depth = 1
             Dim tag = New Regex("<(/?)" & Regex.Escape(open.Groups(1).Value) & "\b[^>]*?(/?)>", RegexOptions.IgnoreCase).Match(Html, start)
             While tag.Success

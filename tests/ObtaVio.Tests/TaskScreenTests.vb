@@ -1,0 +1,165 @@
+Imports C1.Win.C1FlexGrid
+Public Class TaskScreenTests
+
+    Private Shared Function Content(ByVal browser As WebBrowser) As String
+        Return browser.Document.GetElementById("content").InnerHtml
+    End Function
+
+    Private Shared Sub Finish(ByVal screen As Form)
+        screen.Close()
+        Assert.True(WaitFor(Function() MainForm.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub FlashCardsShowTheChosenWordsCardTableAndPlace()
+        Session.Run(Sub()
+                        OpenLesson(1, 1)
+                        Dim cards As ObtaVio.FlashCards = OpenTask(Of ObtaVio.FlashCards)(MainForm.Tile2)
+                        Dim list As C1FlexGrid = Part(cards, "FG_WordList")
+                        Dim picture As C1FlexGrid = Part(cards, "FG_Picture")
+                        Dim label As Integer = picture.Cols("label").Index
+                        Dim words = ObtaVio.MainModule.mWords
+                        Assert.Equal(5, list.Rows.Count)
+                        Assert.Equal("Word - 3", list(2, list.Cols("word").Index))
+                        Assert.True(WaitFor(Function() Content(cards.webBack) IsNot Nothing AndAlso Content(cards.webBack).Contains("bld_red>" & words(0).Word & " <")))
+
+                        ClickCell(list, 2, list.Cols("word").Index)
+                        Assert.Contains("bld_red>" & words(2).Word & " <", Content(cards.webBack))
+                        Assert.Equal("# 3/5", picture(3, label))
+                        Assert.Equal(320, picture.Styles("wc").BackgroundImage.Width)
+
+                        ClickCell(picture, 3, picture.Cols("next").Index)
+                        Assert.Contains("bld_red>" & words(3).Word & " <", Content(cards.webBack))
+                        Assert.Equal("# 4/5", picture(3, label))
+
+                        Click(cards.pTabFlashBack)
+                        Assert.True(cards.webBack.Visible)
+                        Click(cards.lbFlashCard)
+                        Assert.False(cards.webBack.Visible)
+                        cards.btnBitir.PerformClick()
+                        Assert.True(WaitFor(Function() MainForm.Visible))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AWordTestScoresTheShareOfRightChoicesAndMarksThem()
+        Session.Run(Sub()
+                        OpenLesson(1, 1)
+                        Dim test As ObtaVio.WordTest = OpenTask(Of ObtaVio.WordTest)(MainForm.Tile3)
+                        Dim options As C1FlexGrid = Part(test, "gTest")
+                        Dim picture As C1FlexGrid = Part(test, "FG_Picture")
+                        Dim choose = Sub(right As Boolean)
+                                         Dim shown As String = CType(Part(test, "LbEngWord"), Label).Text
+                                         Dim meaning As String = ObtaVio.MainModule.mWords.First(Function(w) w.Word = shown).Meaning
+                                         For r As Integer = 1 To 13 Step 2
+                                             For Each c As Integer In {2, 4}
+                                                 If (CStr(options(r, c)) = meaning) = right Then
+                                                     ClickCell(options, r, c - 1)
+                                                     ClickCell(picture, 3, picture.Cols("next").Index)
+                                                     Return
+                                                 End If
+                                             Next
+                                         Next
+                                         Throw New Xunit.Sdk.XunitException("no such option for " & shown)
+                                     End Sub
+                        choose(True)
+                        choose(True)
+                        choose(False)
+
+                        test.btnBitir.PerformClick()
+                        Assert.Equal("% 40", CType(Part(test, "txtScore"), Control).Text)
+                        Dim result As Integer = test.gPaper.Cols("sonuc").Index
+                        Assert.Same(test.gPaper.Styles("ok"), test.gPaper.GetCellStyle(0, result))
+                        Assert.Same(test.gPaper.Styles("ok"), test.gPaper.GetCellStyle(1, result))
+                        Assert.NotSame(test.gPaper.Styles("ok"), test.gPaper.GetCellStyle(2, result))
+                        Assert.True(test.Visible)
+                        test.btnBitir.PerformClick()
+                        Assert.True(WaitFor(Function() MainForm.Visible))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypedAnswersCountOnlyWhenTheyMatchTheWordExactly()
+        Session.Run(Sub()
+                        OpenLesson(1, 1)
+                        Dim test As ObtaVio.WordTest = OpenTask(Of ObtaVio.WordTest)(MainForm.Tile5)
+                        Dim picture As C1FlexGrid = Part(test, "FG_Picture")
+                        Dim type = Sub(change As Func(Of String, String))
+                                       Dim shown As String = CType(Part(test, "LbEngWord"), Label).Text
+                                       test.txtCevap.Text = change(ObtaVio.MainModule.mWords.First(Function(w) w.Meaning = shown).Word)
+                                       ClickCell(picture, 3, picture.Cols("next").Index)
+                                   End Sub
+                        type(Function(word) word)
+                        type(Function(word) word.ToUpperInvariant())
+                        test.btnBitir.PerformClick()
+                        Assert.Equal("% 20", CType(Part(test, "txtScore"), Control).Text)
+                        Assert.True(test.txtDogruCevap.Visible)
+                        Finish(test)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AListeningTestSpeaksTheWord()
+        Session.Run(Sub()
+                        OpenLesson(1, 1)
+                        Dim spoken As New IO.StringWriter
+                        Dim standardError As IO.TextWriter = Console.Error
+                        Console.SetError(spoken)
+                        Dim test As ObtaVio.WordTest
+                        Try
+                            test = OpenTask(Of ObtaVio.WordTest)(MainForm.Tile6)
+                        Finally
+                            Console.SetError(standardError)
+                        End Try
+                        Dim word As Label = Part(test, "LbEngWord")
+                        Assert.False(word.Visible)
+                        Assert.Contains("speak: " & word.Text, spoken.ToString())
+                        Finish(test)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TestDataFillsBothPanesForTheChosenGroup()
+        Session.Run(Sub()
+                        Session.SignedIn()
+                        Click(MainForm.Button1)
+                        Dim data As ObtaVio.TestData = Application.OpenForms.OfType(Of ObtaVio.TestData)().Single()
+                        Assert.Equal(12, data.cbWGID.Items.Count)
+                        Assert.True(WaitFor(Function() Content(data.wbDetail) IsNot Nothing AndAlso Content(data.wbDetail).Contains("1 - APPLE")))
+
+                        data.cbWGID.SelectedIndex = 10
+                        Dim word As ObtaVio.MainModule.lstWords = ObtaVio.MainModule.mWords(0)
+                        Assert.Equal(11, word.WordsGrupID)
+                        Assert.Contains("bld_red>" & word.Word & " <", Content(data.wbDetail))
+                        Assert.Contains("extratag", Content(data.wbDetail))
+                        Assert.Contains(word.Explanations(0).Aciklama, Content(data.wbExp))
+                        Assert.DoesNotContain("APPLE", Content(data.wbDetail))
+                        Finish(data)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GrammarTipsAskForTheActiveLessonsPage()
+        Session.Run(Sub()
+                        OpenLesson(1, 2)
+                        Dim tips As ObtaVio.GrammerTips = OpenTask(Of ObtaVio.GrammerTips)(MainForm.Tile8)
+                        Dim address As String = "load_grammar_tips.asp?level=1&ders=2&access_token=" & ObtaVio.MainModule.mLoginInfo.access_token
+                        Assert.True(WaitFor(Function() tips.webGrammerTips.Url IsNot Nothing AndAlso tips.webGrammerTips.Url.ToString().EndsWith(address)))
+                        Assert.Equal("Lesson 2", CType(Part(tips, "FG_Navigation"), C1FlexGrid)(0, 4))
+                        Finish(tips)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MegaSpeechShowsTheChosenExerciseAndDeletesItsCopy()
+        Session.Run(Sub()
+                        OpenLesson(1, 1)
+                        Dim speech As ObtaVio.MegaSpeech = OpenTask(Of ObtaVio.MegaSpeech)(MainForm.Tile10)
+                        Assert.Equal("You Say - 2", ObtaVio.MainModule.mMegaSpeechName)
+                        Assert.True(WaitFor(Function() speech.WebMegaSpeech.Url IsNot Nothing AndAlso speech.WebMegaSpeech.Url.ToString().EndsWith("MegaSpeech1-2.html")))
+                        Assert.Contains("You Say 2", speech.WebMegaSpeech.DocumentText)
+                        Assert.True(WaitFor(Function() Not IO.File.Exists(ObtaVio.MainModule.dataPath & "/MegaSpeech1-2.html")))
+                        Finish(speech)
+                    End Sub)
+    End Sub
+End Class
