@@ -596,39 +596,27 @@ Module MainModule
 
     Public Function checkTokenKey() As Boolean
         Dim reqTokenKeyInfo As New reqTokenKey
-        Dim postData As String
         Dim result As Boolean = False
-        Dim mResult As resWebRequest
 
         reqTokenKeyInfo.access_token = mLoginInfo.access_token
         reqTokenKeyInfo.islem = "tokenbilgi"
-        postData = JsonConvert.SerializeObject(reqTokenKeyInfo)
-        mResult = wRequest(serverURL & loginPagesURL, "POST", "application/json; encoding='utf-8'", postData)
+        mTokenKeyStatus = postRequest(Of resTokenKey)(reqTokenKeyInfo)
+        If mTokenKeyStatus Is Nothing Then Return result
 
-        Select Case mResult.statusCode
+        Select Case mTokenKeyStatus.sonuc
             Case "200"
-                mTokenKeyStatus = JsonConvert.DeserializeObject(Of resTokenKey)(mResult.postData)
-                Select Case mTokenKeyStatus.sonuc
-                    Case "200"
-                        mLoginInfo.access_token_exp_date = mTokenKeyStatus.kesinsonaermetarihi 'token suresini guncelle
-                        result = True
-                    Case "1000"
-                        MsgBox("Oturum süreniz dolmuş veya kullanıcı hesabınızla yeni bir oturum açılmış." & vbNewLine _
-                               & "Tekrar giriş yapmalısınız!")
-                        Application.Exit()
-                End Select
-            Case "1001"
-                MsgBox("Web WebException : " & vbNewLine & mResult.postData)
-            Case "1002"
-                MsgBox("Exception : " & vbNewLine & mResult.postData)
-            Case Else
-                MsgBox("HTTP Error : " & vbNewLine & serverURL & loginPagesURL & vbNewLine & mResult.postData)
+                mLoginInfo.access_token_exp_date = mTokenKeyStatus.kesinsonaermetarihi 'token suresini guncelle
+                result = True
+            Case "1000"
+                MsgBox("Oturum süreniz dolmuş veya kullanıcı hesabınızla yeni bir oturum açılmış." & vbNewLine _
+                       & "Tekrar giriş yapmalısınız!")
+                Application.Exit()
         End Select
         Return result
     End Function
     ''' <summary>
-    ''' Posts mRequest as JSON to the login pages and reads the answer as T. A web error is shown the
-    ''' way checkTokenKey shows it and gives Nothing.
+    ''' Posts mRequest as JSON to the login pages and reads the answer as T. A web error is shown
+    ''' in a message box and gives Nothing.
     ''' </summary>
     Public Function postRequest(Of T)(ByVal mRequest As Object) As T
         Dim mResult As resWebRequest = wRequest(serverURL & loginPagesURL, "POST", "application/json; encoding='utf-8'", JsonConvert.SerializeObject(mRequest))

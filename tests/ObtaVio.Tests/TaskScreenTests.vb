@@ -1,4 +1,3 @@
-Imports C1.Win.C1FlexGrid
 Public Class TaskScreenTests
 
     Private Shared Function Content(ByVal browser As WebBrowser) As String
