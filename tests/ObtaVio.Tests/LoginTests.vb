@@ -58,4 +58,16 @@ Public Class LoginTests
                         Assert.Equal(20L, execute("SELECT COUNT(*) FROM words WHERE ModifyDate > 0"))
                     End Sub)
     End Sub
+    <Fact>
+    Public Sub TheForgottenPasswordLinkSendsTheEmailAndShowsTheAnswer()
+        Session.Run(Sub()
+                        Session.SignedIn()
+                        Using login As New ObtaVio.Login
+                            login.Show()
+                            Assert.Equal({"Yeni şifreniz e-posta adresinize gönderildi."}, MessageBoxesOf(Sub() ClickLink(login.lnkSifremiUnuttum), "ayse.yilmaz@example.com"))
+                            Assert.Empty(MessageBoxesOf(Sub() ClickLink(login.lnkSifremiUnuttum), "kimse@example.com"))
+                            Assert.NotEqual("", login.lbStatus.Text)
+                        End Using
+                    End Sub)
+    End Sub
 End Class

@@ -84,9 +84,10 @@ Friend Module Session
     End Sub
 
     ''' <summary>
-    ''' Runs action and closes each message box it shows, returning their texts.
+    ''' Runs action and answers the dialogs it shows: an input box gets answer and OK, a message box
+    ''' is closed. Returns the message boxes' texts.
     ''' </summary>
-    Friend Function MessageBoxesOf(ByVal action As Action) As List(Of String)
+    Friend Function MessageBoxesOf(ByVal action As Action, Optional ByVal answer As String = "") As List(Of String)
         Dim texts As New List(Of String)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
@@ -94,6 +95,9 @@ Friend Module Session
                                        If f.GetType().Name = "MessageBoxForm" Then
                                            texts.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                            f.Close()
+                                       ElseIf f.GetType() Is GetType(Form) AndAlso f.Visible Then
+                                           f.Controls.OfType(Of TextBox)().First().Text = answer
+                                           CType(f.AcceptButton, Button).PerformClick()
                                        End If
                                    Next
                                End Sub
