@@ -11,7 +11,7 @@ Public Class LoginTests
                         ObtaVio.DatabaseModule.getLessons()
                         Assert.Equal({1, 2, 11, 12}, ObtaVio.MainModule.mLessons.Select(Function(l) l.WordsGrupID).ToArray())
                         ObtaVio.DatabaseModule.getWordDetails(1)
-                        Assert.Equal(5, ObtaVio.MainModule.mWords.Length)
+                        Assert.Equal(15, ObtaVio.MainModule.mWords.Length)
                         Assert.All(ObtaVio.MainModule.mWords, Sub(w) Assert.NotEmpty(w.Details))
                         Dim head(15) As Byte
                         Using f As IO.Stream = IO.File.OpenRead(ObtaVio.MainModule.dataPath & "/ObtaVioWords.db3")
@@ -55,7 +55,7 @@ Public Class LoginTests
                         execute("UPDATE words SET ModifyDate = 0")
                         ObtaVio.DatabaseModule.getCurrentData("kelimelistesi", False)
                         Assert.NotEqual("changed", execute("SELECT Word FROM words WHERE WordID = 1"))
-                        Assert.Equal(20L, execute("SELECT COUNT(*) FROM words WHERE ModifyDate > 0"))
+                        Assert.Equal(30L, execute("SELECT COUNT(*) FROM words WHERE ModifyDate > 0"))
                     End Sub)
     End Sub
     <Fact>

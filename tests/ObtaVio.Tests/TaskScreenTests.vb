@@ -18,18 +18,18 @@ Public Class TaskScreenTests
                         Dim picture As C1FlexGrid = Part(cards, "FG_Picture")
                         Dim label As Integer = picture.Cols("label").Index
                         Dim words = ObtaVio.MainModule.mWords
-                        Assert.Equal(5, list.Rows.Count)
+                        Assert.Equal(15, list.Rows.Count)
                         Assert.Equal("Word - 3", list(2, list.Cols("word").Index))
                         Assert.True(WaitFor(Function() Content(cards.webBack) IsNot Nothing AndAlso Content(cards.webBack).Contains("bld_red>" & words(0).Word & " <")))
 
                         ClickCell(list, 2, list.Cols("word").Index)
                         Assert.Contains("bld_red>" & words(2).Word & " <", Content(cards.webBack))
-                        Assert.Equal("# 3/5", picture(3, label))
+                        Assert.Equal("# 3/15", picture(3, label))
                         Assert.Equal(320, picture.Styles("wc").BackgroundImage.Width)
 
                         ClickCell(picture, 3, picture.Cols("next").Index)
                         Assert.Contains("bld_red>" & words(3).Word & " <", Content(cards.webBack))
-                        Assert.Equal("# 4/5", picture(3, label))
+                        Assert.Equal("# 4/15", picture(3, label))
 
                         Click(cards.pTabFlashBack)
                         Assert.True(cards.webBack.Visible)
@@ -61,12 +61,13 @@ Public Class TaskScreenTests
                                          Next
                                          Throw New Xunit.Sdk.XunitException("no such option for " & shown)
                                      End Sub
+                        Assert.Equal(14, (From r In Enumerable.Range(0, 7), c In {2, 4} Select CStr(options(2 * r + 1, c))).Distinct().Count())
                         choose(True)
                         choose(True)
                         choose(False)
 
                         test.btnBitir.PerformClick()
-                        Assert.Equal("% 40", CType(Part(test, "txtScore"), Control).Text)
+                        Assert.Equal("% 13.33", CType(Part(test, "txtScore"), Control).Text)
                         Dim result As Integer = test.gPaper.Cols("sonuc").Index
                         Assert.Same(test.gPaper.Styles("ok"), test.gPaper.GetCellStyle(0, result))
                         Assert.Same(test.gPaper.Styles("ok"), test.gPaper.GetCellStyle(1, result))
@@ -91,7 +92,7 @@ Public Class TaskScreenTests
                         type(Function(word) word)
                         type(Function(word) word.ToUpperInvariant())
                         test.btnBitir.PerformClick()
-                        Assert.Equal("% 20", CType(Part(test, "txtScore"), Control).Text)
+                        Assert.Equal("% 6.67", CType(Part(test, "txtScore"), Control).Text)
                         Assert.True(test.txtDogruCevap.Visible)
                         Finish(test)
                     End Sub)
