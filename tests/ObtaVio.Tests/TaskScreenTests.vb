@@ -47,21 +47,21 @@ Public Class TaskScreenTests
                         Dim test As ObtaVio.WordTest = OpenTask(Of ObtaVio.WordTest)(MainForm.Tile3)
                         Dim options As C1FlexGrid = Part(test, "gTest")
                         Dim picture As C1FlexGrid = Part(test, "FG_Picture")
+                        ' The fourteen option texts stand in rows 1, 3 .. 13, columns 2 and 4; each one's button is left of it.
+                        Dim slots = (From r In Enumerable.Range(0, 7), c In {2, 4} Select (Row:=2 * r + 1, Col:=c)).ToList()
                         Dim choose = Sub(right As Boolean)
                                          Dim shown As String = CType(Part(test, "LbEngWord"), Label).Text
                                          Dim meaning As String = ObtaVio.MainModule.mWords.First(Function(w) w.Word = shown).Meaning
-                                         For r As Integer = 1 To 13 Step 2
-                                             For Each c As Integer In {2, 4}
-                                                 If (CStr(options(r, c)) = meaning) = right Then
-                                                     ClickCell(options, r, c - 1)
-                                                     ClickCell(picture, 3, picture.Cols("next").Index)
-                                                     Return
-                                                 End If
-                                             Next
+                                         For Each slot In slots
+                                             If (CStr(options(slot.Row, slot.Col)) = meaning) = right Then
+                                                 ClickCell(options, slot.Row, slot.Col - 1)
+                                                 ClickCell(picture, 3, picture.Cols("next").Index)
+                                                 Return
+                                             End If
                                          Next
                                          Throw New Xunit.Sdk.XunitException("no such option for " & shown)
                                      End Sub
-                        Assert.Equal(14, (From r In Enumerable.Range(0, 7), c In {2, 4} Select CStr(options(2 * r + 1, c))).Distinct().Count())
+                        Assert.Equal(14, slots.Select(Function(slot) CStr(options(slot.Row, slot.Col))).Distinct().Count())
                         choose(True)
                         choose(True)
                         choose(False)
