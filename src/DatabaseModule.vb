@@ -114,7 +114,7 @@ Module DatabaseModule
                                 updateWordList(showProgress)
                             Case "1000"
                                 MsgBox("Oturum süreniz dolmuş veya kullanıcı hesabınızla yeni bir oturum açılmış." & vbNewLine & "Tekrar giriş yapmalısınız!")
-                                Application.Exit()
+                                Environment.Exit(0)
                         End Select
                     Case "kelimedetaylari"
                         mCurrentWordDetails = Newtonsoft.Json.JsonConvert.DeserializeObject(Of resWordDetails)(sRes.postData)
@@ -123,7 +123,7 @@ Module DatabaseModule
                                 updateWordDetails(showProgress)
                             Case "1000"
                                 MsgBox("Oturum süreniz dolmuş veya kullanıcı hesabınızla yeni bir oturum açılmış." & vbNewLine & "Tekrar giriş yapmalısınız!")
-                                Application.Exit()
+                                Environment.Exit(0)
                         End Select
                     Case "kelimeaciklamalari"
                         mCurrentWordExplanations = Newtonsoft.Json.JsonConvert.DeserializeObject(Of resWordExplanations)(sRes.postData)
@@ -132,7 +132,7 @@ Module DatabaseModule
                                 updateWordExplanations(showProgress)
                             Case "1000"
                                 MsgBox("Oturum süreniz dolmuş veya kullanıcı hesabınızla yeni bir oturum açılmış." & vbNewLine & "Tekrar giriş yapmalısınız!")
-                                Application.Exit()
+                                Environment.Exit(0)
                         End Select
                 End Select
             Case "1001"
@@ -214,7 +214,7 @@ Module DatabaseModule
 
     Private Sub veriTabaniDosyasiYukle()
         Dim client As New Net.WebClient
-        Dim downloadURL As String = "http://www.wordsdata.example/data/ObtaVioWords.zip"
+        Dim downloadURL As String = "https://www.wordsdata.example/data/ObtaVioWords.zip"
         databaseZipFile = dataPath + "\ObtaVioWords.zip"
         AddHandler client.DownloadProgressChanged, AddressOf update_DBProgressChanged
         AddHandler client.DownloadFileCompleted, AddressOf update_DBDownloadCompleted
@@ -228,7 +228,7 @@ Module DatabaseModule
         rBytes = CDbl(Double.Parse(e.BytesReceived.ToString))
         tBytes = CDbl(Double.Parse(e.TotalBytesToReceive.ToString))
         Dim perc = (rBytes / tBytes) * 100
-        Login.pgBar.Value = Integer.Parse(Math.Truncate(perc).ToString)
+        If tBytes > 0 Then Login.pgBar.Value = Integer.Parse(Math.Truncate(perc).ToString)
     End Sub
 
     Private Sub update_DBDownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
@@ -366,7 +366,7 @@ Module DatabaseModule
         Dim cmd As New SQLiteCommand(mQuery, dbConnection)
         Dim dr As SQLiteDataReader = cmd.ExecuteReader()
         While dr.Read()
-            getMaxWordGroupID = dr(0) & ""
+            If Not IsDBNull(dr(0)) Then getMaxWordGroupID = dr(0)
         End While
         dr.Close()
     End Function

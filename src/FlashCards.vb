@@ -420,11 +420,12 @@ Public Class FlashCards
             ' Moving the cursor to the last row before readyState is set, and then to row 0 after
             ' it, makes the second move a real row change. That change fires AfterRowColChange,
             ' which styles and loads the first word. With a single row, old and new are both 0, so
-            ' no change is reported.
+            ' no change is reported and that row is made the current word here.
             .Row = .Rows.Count - 1
 
             readyState = True
             If .Rows.Count >= 1 Then .Row = 0
+            If .Rows.Count = 1 Then currentWordNo = 0
 
         End With
         Me.FG_WordList.Redraw = True
@@ -647,8 +648,8 @@ Public Class FlashCards
                 .SetCellStyle(oldRow, .Cols("right").Index, .Styles("stylRight"))
                 .SetCellStyle(newRow, .Cols("right").Index, .Styles("stylRightSelected"))
 
-                ' Scrolls only when the new row is above the first visible row.
-                If .TopRow > newRow Then .ShowCell(newRow, .Cols("left").Index)
+                ' Scrolls the new row into view, above or below the visible rows.
+                .ShowCell(newRow, .Cols("left").Index)
 
                 currentWordNo = newRow
 
@@ -726,6 +727,7 @@ Public Class FlashCards
                 mBrush = New SolidBrush(mColor)
                 mg.DrawString(mrg, mFont2, mBrush, mPoint)
                 mg.Dispose()
+                returnValue.Dispose()
 
                 ' The card picture is the background of the merged "wc" cell. Replacing the
                 ' style's image updates the card without touching the cell.
@@ -736,6 +738,7 @@ Public Class FlashCards
         Else
             Me.FG_Picture.Styles("wc").BackgroundImage = Nothing
         End If
+        myZip.Close()
 
         'html
         Dim strJs As String
@@ -842,12 +845,13 @@ Public Class FlashCards
 
     ''' <summary>
     ''' Prepares text for a single-quoted script string in a double-quoted HTML attribute. Tags and
-    ''' double quotes are removed, line feeds are dropped, and single quotes are escaped: "don't"
+    ''' double quotes are removed, line breaks are dropped, and single quotes are escaped: "don't"
     ''' becomes "don\'t".
     ''' </summary>
     Public Function clearSpeachText(mText As String) As String
         mText = StripTags(mText)
         mText = Replace(mText, """", "")
+        mText = Replace(mText, vbCr, "")
         mText = Replace(mText, vbLf, "")
         mText = Replace(mText, "'", "\'")
         Return mText

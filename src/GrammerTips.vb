@@ -58,7 +58,7 @@ Public Class GrammerTips
 
         End With
 
-        webGrammerTips.Navigate("http://www.englishcourse.example/portal/api/load_grammar_tips.asp?level=" & mActiveLevel & "&ders=" & mActiveLesson & "&access_token=" & mLoginInfo.access_token)
+        webGrammerTips.Navigate("https://www.englishcourse.example/portal/api/load_grammar_tips.asp?level=" & mActiveLevel & "&ders=" & mActiveLesson & "&access_token=" & mLoginInfo.access_token)
 
     End Sub
 End Class

@@ -407,7 +407,7 @@ Module MainModule
                 If Not objHDDs("Model") Is Nothing Then
                     ReDim Preserve mSystemInfo.HDDInfo(cntr)
                     mSystemInfo.HDDInfo(cntr) = New mHDDInfo
-                    mSystemInfo.HDDInfo(cntr).hddInterfaceType = objHDDs("InterfaceType").ToString
+                    mSystemInfo.HDDInfo(cntr).hddInterfaceType = objHDDs("InterfaceType") & ""
                     mSystemInfo.HDDInfo(cntr).hddModel = objHDDs("Model").ToString
                     cntr += 1
                 End If
@@ -430,21 +430,21 @@ Module MainModule
             For Each objItem As Management.ManagementObject In objSound.Get
                 ReDim Preserve mSystemInfo.SoundDevices(cntr)
                 mSystemInfo.SoundDevices(cntr) = New mSoundDeviceInfo
-                mSystemInfo.SoundDevices(cntr).Caption = objItem.GetPropertyValue("Caption").ToString
-                mSystemInfo.SoundDevices(cntr).ConfigManagerErrorCode = objItem.GetPropertyValue("ConfigManagerErrorCode").ToString
-                mSystemInfo.SoundDevices(cntr).ConfigManagerUserConfig = objItem.GetPropertyValue("ConfigManagerUserConfig").ToString
-                mSystemInfo.SoundDevices(cntr).CreationClassName = objItem.GetPropertyValue("CreationClassName").ToString
-                mSystemInfo.SoundDevices(cntr).Description = objItem.GetPropertyValue("Description").ToString
-                mSystemInfo.SoundDevices(cntr).DeviceID = objItem.GetPropertyValue("DeviceID").ToString
-                mSystemInfo.SoundDevices(cntr).Manufacturer = objItem.GetPropertyValue("Manufacturer").ToString
-                mSystemInfo.SoundDevices(cntr).Name = objItem.GetPropertyValue("Name").ToString
-                mSystemInfo.SoundDevices(cntr).PNPDeviceID = objItem.GetPropertyValue("PNPDeviceID").ToString
-                mSystemInfo.SoundDevices(cntr).PowerManagementSupported = objItem.GetPropertyValue("PowerManagementSupported").ToString
-                mSystemInfo.SoundDevices(cntr).ProductName = objItem.GetPropertyValue("ProductName").ToString
-                mSystemInfo.SoundDevices(cntr).Status = objItem.GetPropertyValue("Status").ToString
-                mSystemInfo.SoundDevices(cntr).StatusInfo = objItem.GetPropertyValue("StatusInfo").ToString
-                mSystemInfo.SoundDevices(cntr).SystemCreationClassName = objItem.GetPropertyValue("SystemCreationClassName").ToString
-                mSystemInfo.SoundDevices(cntr).SystemName = objItem.GetPropertyValue("SystemName").ToString
+                mSystemInfo.SoundDevices(cntr).Caption = objItem.GetPropertyValue("Caption") & ""
+                mSystemInfo.SoundDevices(cntr).ConfigManagerErrorCode = objItem.GetPropertyValue("ConfigManagerErrorCode") & ""
+                mSystemInfo.SoundDevices(cntr).ConfigManagerUserConfig = objItem.GetPropertyValue("ConfigManagerUserConfig") & ""
+                mSystemInfo.SoundDevices(cntr).CreationClassName = objItem.GetPropertyValue("CreationClassName") & ""
+                mSystemInfo.SoundDevices(cntr).Description = objItem.GetPropertyValue("Description") & ""
+                mSystemInfo.SoundDevices(cntr).DeviceID = objItem.GetPropertyValue("DeviceID") & ""
+                mSystemInfo.SoundDevices(cntr).Manufacturer = objItem.GetPropertyValue("Manufacturer") & ""
+                mSystemInfo.SoundDevices(cntr).Name = objItem.GetPropertyValue("Name") & ""
+                mSystemInfo.SoundDevices(cntr).PNPDeviceID = objItem.GetPropertyValue("PNPDeviceID") & ""
+                mSystemInfo.SoundDevices(cntr).PowerManagementSupported = objItem.GetPropertyValue("PowerManagementSupported") & ""
+                mSystemInfo.SoundDevices(cntr).ProductName = objItem.GetPropertyValue("ProductName") & ""
+                mSystemInfo.SoundDevices(cntr).Status = objItem.GetPropertyValue("Status") & ""
+                mSystemInfo.SoundDevices(cntr).StatusInfo = objItem.GetPropertyValue("StatusInfo") & ""
+                mSystemInfo.SoundDevices(cntr).SystemCreationClassName = objItem.GetPropertyValue("SystemCreationClassName") & ""
+                mSystemInfo.SoundDevices(cntr).SystemName = objItem.GetPropertyValue("SystemName") & ""
                 cntr = cntr + 1
             Next
         Catch ex As Exception

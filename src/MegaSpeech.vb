@@ -80,11 +80,12 @@ Public Class MegaSpeech
         Else
             WebMegaSpeech.Navigate("")
         End If
+        myZip.Close()
     End Sub
     Dim mSwfFileName As String
     
     Private Sub WebMegaSpeech_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebMegaSpeech.DocumentCompleted
-        System.IO.File.Delete(mSwfFileName)
+        If mSwfFileName IsNot Nothing Then System.IO.File.Delete(mSwfFileName)
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged

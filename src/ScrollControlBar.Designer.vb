@@ -1,12 +1,8 @@
 Partial Class ScrollControlBar
     Inherits System.Windows.Forms.Panel
 
-    ''' <summary>
-    ''' ctrl references the container itself until MyInit walks its children.
-    ''' </summary>
     Public Sub New()
         AutoScroll = True
-        ctrl = Me
     End Sub
 
     Public Property BorderWidth As Integer = 1

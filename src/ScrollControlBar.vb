@@ -42,8 +42,7 @@ Public Class ScrollControlBar
 
 
     ''' <summary>
-    ''' Recomputes AvailableWidth and AvailableHeight from the children of ctrl; ctrl must reference
-    ''' the container first, since its Width is read.
+    ''' Recomputes AvailableWidth and AvailableHeight from the children of this container.
     ''' </summary>
     Public Sub MyInit()
         ' Totals restart at zero so repeated calls do not pile up.
@@ -52,15 +51,15 @@ Public Class ScrollControlBar
         aw = 0
         tw = 0
         th = 0
-        cvsw = ctrl.Width
+        cvsw = Me.Width
         If pm = True Then
             'see what controls need what
-            For Each ctrl In ctrl.Controls
+            For Each ctrl In Me.Controls
 
                 ' Example: children 30 and 40 high, stacked at 0 and 30, give 30-0+10 = 40, then
                 ' 70-30+10 = 50.
                 ah = Math.Max(ah, ctrl.Bottom - alc + 10)
-                aw = Math.Max(aw, ctrl.Width) + 16
+                aw = Math.Max(aw, ctrl.Width + 16)
                 alc += ctrl.Height
                 ctrl.Visible = False
             Next
@@ -70,14 +69,12 @@ Public Class ScrollControlBar
             aw = 0
             alc = 0
 
-            ' The loop reuses ctrl, so afterwards it holds the last child rather than the
-            ' container.
-            For Each ctrl In ctrl.Controls
+            For Each ctrl In Me.Controls
                 ctrl.Top -= Me.VerticalScroll.Value
 
 
                 ah = Math.Max(ah, ctrl.Bottom - alc + 10)
-                aw = Math.Max(aw, ctrl.Width) + BorderWidth + 2 + ShadowWidth
+                aw = Math.Max(aw, ctrl.Width + BorderWidth + 2 + ShadowWidth)
                 alc += ctrl.Height
                 ctrl.Visible = True
             Next

@@ -13,8 +13,8 @@ Public Class TestData
     Dim mMaxGoupID As Integer
     Dim mSpeaker As New SpeechSynthesizer
     ''' <summary>
-    ''' Stays True until wbDetail has finished loading its page, because loadDetails writes into an
-    ''' element of that page.
+    ''' Stays True until wbDetail and wbExp have finished loading their pages, because loadDetails
+    ''' writes into an element of each.
     ''' </summary>
     Dim firstLoad As Boolean
 
@@ -114,8 +114,9 @@ Public Class TestData
                         Else
                             strTriKarisik = "maintdodd"
                         End If
-                        ' clearSpeachText drops tags, double quotes and line feeds, because the
-                        ' text sits inside a double-quoted onclick attribute.
+                        ' clearSpeachText drops tags, double quotes and line breaks and escapes
+                        ' single quotes, because the text sits in a single-quoted script string
+                        ' inside a double-quoted onclick attribute.
                         wbFront &= "<tr><td class=" & strTriKarisik & "><div onclick="" speechText('" & clearSpeachText(currentGruptipi.Details(x).English) & "')"" class=bgSpeaker>" & currentGruptipi.Details(x).English & "</div></td><td class=" & strTriKarisik & ">" & currentGruptipi.Details(x).Turkish & "</td></tr>"
                         intTabloSayi += 1
                     Else
@@ -172,14 +173,17 @@ Public Class TestData
     Public Function clearSpeachText(ByVal mText As String) As String
         mText = StripTags(mText)
         mText = Replace(mText, """", "")
+        mText = Replace(mText, vbCr, "")
         mText = Replace(mText, vbLf, "")
+        mText = Replace(mText, "'", "\'")
         Return mText
     End Function
     ''' <summary>
-    ''' Only the first completed load renders the content; later loads of this page do not.
+    ''' The content is rendered once both pages have loaded, whichever finishes last; later loads do
+    ''' not render it again.
     ''' </summary>
-    Private Sub wbDetail_DocumentCompleted(sender As System.Object, e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbDetail.DocumentCompleted
-        If firstLoad Then
+    Private Sub wbDetail_DocumentCompleted(sender As System.Object, e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbDetail.DocumentCompleted, wbExp.DocumentCompleted
+        If firstLoad And wbDetail.ReadyState = WebBrowserReadyState.Complete And wbExp.ReadyState = WebBrowserReadyState.Complete Then
             loadDetails()
             firstLoad = False
         End If

@@ -51,6 +51,7 @@ Module WebRequest
                 ' gives statusCode "404" and postData "404Not Found".
                 resReq.statusCode = CInt(CType(e.Response, HttpWebResponse).StatusCode)
                 resReq.postData = resReq.statusCode & CType(e.Response, HttpWebResponse).StatusDescription
+                e.Response.Close()
             Else
                 ' "1001" covers failures with no HTTP answer, such as a timeout or a failed
                 ' connection.
@@ -69,7 +70,7 @@ Module WebRequest
         Dim resReq As New resWebRequest
         Try
             Dim request As HttpWebRequest = CType(System.Net.WebRequest.Create(URL), HttpWebRequest)
-            request.Timeout = 15000 'timeout in 15 seconds
+            request.Timeout = 15000 'timeout in 15 seconds; Mono applies it to the asynchronous calls below, .NET Framework does not
             request.Method = method
             request.AllowWriteStreamBuffering = True
 
@@ -77,16 +78,16 @@ Module WebRequest
                 request.ContentType = mContentType
                 Dim byteArray As Byte() = New UTF8Encoding().GetBytes(POSTdata)
                 request.ContentLength = byteArray.Length
-                Dim ds As Stream = request.GetRequestStream()
+                Dim ds As Stream = Await request.GetRequestStreamAsync()
                 ds.Write(byteArray, 0, byteArray.Length)
                 ds.Close()
             End If
 
-            Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+            Dim response As HttpWebResponse = CType(Await request.GetResponseAsync(), HttpWebResponse)
             If response.StatusCode = HttpStatusCode.OK Then
                 resReq.statusCode = "200" 'ok
                 Dim ds As StreamReader = New StreamReader(response.GetResponseStream)
-                resReq.postData = ds.ReadToEnd
+                resReq.postData = Await ds.ReadToEndAsync()
             End If
 
             response.Close()
@@ -95,6 +96,7 @@ Module WebRequest
             If e.Status = WebExceptionStatus.ProtocolError Then 'other wise return 1001
                 resReq.statusCode = CInt(CType(e.Response, HttpWebResponse).StatusCode)
                 resReq.postData = resReq.statusCode & CType(e.Response, HttpWebResponse).StatusDescription
+                e.Response.Close()
             Else
                 resReq.statusCode = "1001"
                 resReq.postData = "An error occurred: " & e.Message

@@ -570,9 +570,9 @@ Public Class WordTest
             Case 3, 5
                 questionNode.SetAttribute("cevap", txtCevap.Text)
                 If txtCevap.Text = "" Then
-                    gPaper.SetCellStyle(gPaper.Row, gPaper.Cols("cevap").Index, gPaper.Styles("optionempty"))
+                    gPaper.SetCellStyle(questionNo, gPaper.Cols("cevap").Index, gPaper.Styles("optionempty"))
                 Else
-                    gPaper.SetCellStyle(gPaper.Row, gPaper.Cols("cevap").Index, gPaper.Styles("optionfull"))
+                    gPaper.SetCellStyle(questionNo, gPaper.Cols("cevap").Index, gPaper.Styles("optionfull"))
                 End If
         End Select
     End Sub

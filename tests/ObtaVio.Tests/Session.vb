@@ -17,7 +17,8 @@ Friend Module Session
     End Property
 
     ''' <summary>
-    ''' Runs body on the UI thread and rethrows what it throws.
+    ''' Runs body on the UI thread and rethrows what it throws, or else the first exception that an
+    ''' event handler threw meanwhile.
     ''' </summary>
     Friend Sub Run(ByVal body As Action)
         SyncLock work
@@ -35,11 +36,14 @@ Friend Module Session
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using done As New Threading.ManualResetEventSlim
             work.Add(Sub()
+                         Dim handlerFailed As Threading.ThreadExceptionEventHandler = Sub(sender, e) If failure Is Nothing Then failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(e.Exception)
+                         AddHandler Application.ThreadException, handlerFailed
                          Try
                              body()
                          Catch ex As Exception
                              failure = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
                          Finally
+                             RemoveHandler Application.ThreadException, handlerFailed
                              done.Set()
                          End Try
                      End Sub)

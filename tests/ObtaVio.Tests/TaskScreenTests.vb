@@ -1,7 +1,7 @@
 Public Class TaskScreenTests
 
     Private Shared Function Content(ByVal browser As WebBrowser) As String
-        Return browser.Document.GetElementById("content").InnerHtml
+        Return browser.Document?.GetElementById("content")?.InnerHtml
     End Function
 
     Private Shared Sub Finish(ByVal screen As Form)
@@ -37,6 +37,25 @@ Public Class TaskScreenTests
                         Assert.False(cards.webBack.Visible)
                         cards.btnBitir.PerformClick()
                         Assert.True(WaitFor(Function() MainForm.Visible))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FlashCardsOfAOneWordLessonShowThatWord()
+        Session.Run(Sub()
+                        Session.SignedIn()
+                        Dim execute = Sub(sql As String) Call New System.Data.SQLite.SQLiteCommand(sql, ObtaVio.DatabaseModule.dbConnection).ExecuteNonQuery()
+                        execute("UPDATE words SET Silindi = 1 WHERE WordsGrupID = 12 AND WordID > (SELECT MIN(WordID) FROM words WHERE WordsGrupID = 12)")
+                        Try
+                            OpenLesson(2, 2)
+                            Dim cards As ObtaVio.FlashCards = OpenTask(Of ObtaVio.FlashCards)(MainForm.Tile2)
+                            Dim picture As C1FlexGrid = Part(cards, "FG_Picture")
+                            Assert.True(WaitFor(Function() Content(cards.webBack) IsNot Nothing AndAlso Content(cards.webBack).Contains("bld_red>" & ObtaVio.MainModule.mWords(0).Word & " <")))
+                            Assert.Equal("# 1/1", picture(3, picture.Cols("label").Index))
+                            Finish(cards)
+                        Finally
+                            execute("UPDATE words SET Silindi = 0 WHERE WordsGrupID = 12")
+                        End Try
                     End Sub)
     End Sub
 
@@ -91,6 +110,11 @@ Public Class TaskScreenTests
                                    End Sub
                         type(Function(word) word)
                         type(Function(word) word.ToUpperInvariant())
+                        Dim mark As Integer = test.gPaper.Cols("cevap").Index
+                        test.txtCevap.Text = "wrong"
+                        test.gPaper.Row = 5
+                        Assert.Same(test.gPaper.Styles("optionfull"), test.gPaper.GetCellStyle(2, mark))
+                        Assert.NotSame(test.gPaper.Styles("optionfull"), test.gPaper.GetCellStyle(5, mark))
                         test.btnBitir.PerformClick()
                         Assert.Equal("% 6.67", CType(Part(test, "txtScore"), Control).Text)
                         Assert.True(test.txtDogruCevap.Visible)
@@ -126,6 +150,7 @@ Public Class TaskScreenTests
                         Dim data As ObtaVio.TestData = Application.OpenForms.OfType(Of ObtaVio.TestData)().Single()
                         Assert.Equal(12, data.cbWGID.Items.Count)
                         Assert.True(WaitFor(Function() Content(data.wbDetail) IsNot Nothing AndAlso Content(data.wbDetail).Contains("1 - APPLE")))
+                        Assert.Contains("speechText('Don\'t run in the classroom.')", Content(data.wbDetail))
 
                         data.cbWGID.SelectedIndex = 10
                         Dim word As ObtaVio.MainModule.lstWords = ObtaVio.MainModule.mWords(0)
@@ -135,6 +160,18 @@ Public Class TaskScreenTests
                         Assert.Contains(word.Explanations(0).Aciklama, Content(data.wbExp))
                         Assert.DoesNotContain("APPLE", Content(data.wbDetail))
                         Finish(data)
+
+                        Dim synced As System.Data.SQLite.SQLiteConnection = ObtaVio.DatabaseModule.dbConnection
+                        Using empty As New System.Data.SQLite.SQLiteConnection("Data Source=:memory:")
+                            empty.Open()
+                            Call New System.Data.SQLite.SQLiteCommand("CREATE TABLE words(WordsGrupID INTEGER)", empty).ExecuteNonQuery()
+                            ObtaVio.DatabaseModule.dbConnection = empty
+                            Try
+                                Assert.Equal(0, ObtaVio.DatabaseModule.getMaxWordGroupID())
+                            Finally
+                                ObtaVio.DatabaseModule.dbConnection = synced
+                            End Try
+                        End Using
                     End Sub)
     End Sub
 
@@ -145,6 +182,7 @@ Public Class TaskScreenTests
                         Dim tips As ObtaVio.GrammerTips = OpenTask(Of ObtaVio.GrammerTips)(MainForm.Tile8)
                         Dim address As String = "load_grammar_tips.asp?level=1&ders=2&access_token=" & ObtaVio.MainModule.mLoginInfo.access_token
                         Assert.True(WaitFor(Function() tips.webGrammerTips.Url IsNot Nothing AndAlso tips.webGrammerTips.Url.ToString().EndsWith(address)))
+                        Assert.Equal("https", tips.webGrammerTips.Url.Scheme)
                         Assert.Equal("Lesson 2", CType(Part(tips, "FG_Navigation"), C1FlexGrid)(0, 4))
                         Finish(tips)
                     End Sub)
@@ -160,6 +198,14 @@ Public Class TaskScreenTests
                         Assert.Contains("You Say 2", speech.WebMegaSpeech.DocumentText)
                         Assert.True(WaitFor(Function() Not IO.File.Exists(ObtaVio.MainModule.dataPath & "/MegaSpeech1-2.html")))
                         Finish(speech)
+
+                        ObtaVio.MainModule.mMegaSpeechFile = "MegaSpeech-none.html"
+                        Dim missing As ObtaVio.MegaSpeech = Session.Forms.MegaSpeech
+                        Dim loaded As Boolean = False
+                        AddHandler missing.WebMegaSpeech.DocumentCompleted, Sub() loaded = True
+                        missing.Show()
+                        Assert.True(WaitFor(Function() loaded))
+                        Finish(missing)
                     End Sub)
     End Sub
 End Class
