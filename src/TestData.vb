@@ -10,7 +10,7 @@ Public Class TestData
     ''' Highest group ID; the combo box is filled with 1 through this value, so zero or less leaves
     ''' it empty.
     ''' </summary>
-    Dim mMaxGoupID As Integer
+    Dim mMaxGroupID As Integer
     Dim mSpeaker As New SpeechSynthesizer
     ''' <summary>
     ''' Stays True until wbDetail and wbExp have finished loading their pages, because loadDetails
@@ -27,8 +27,8 @@ Public Class TestData
     ''' </summary>
     Private Sub TestData_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         firstLoad = True
-        mMaxGoupID = getMaxWordGroupID()
-        For i As Integer = 1 To mMaxGoupID
+        mMaxGroupID = getMaxWordGroupID()
+        For i As Integer = 1 To mMaxGroupID
             cbWGID.Items.Add(i)
         Next i
         cbWGID.Text = 1
@@ -79,7 +79,7 @@ Public Class TestData
     ''' "content".
     ''' </summary>
     Private Sub loadDetails()
-        Dim currentGruptipi As lstWords
+        Dim currentWord As lstWords
         Dim wbsonuc As String
         Dim strEkstra As String = "<div id='ekstra'>"
         Dim wbFront As String = ""
@@ -89,72 +89,72 @@ Public Class TestData
         For i As Integer = CInt(cbWGID.Text) To CInt(cbWGID.Text)
             getWordDetails(i)
             For z As Integer = 0 To mWords.Count - 1
-                currentGruptipi = mWords(z)
+                currentWord = mWords(z)
                 ' Replace works on the whole accumulated string; earlier blocks no longer hold
                 ' placeholders, so only the block just added is filled.
                 wbFront &= "<p class=headerword>[Big_Word]</p><div id=word><p><span class=bld_red>[Small_Word] </span><span class=bld>( [Word_Pron] )</span> : <span class=wordtype>( [Word_Type] )</span> [Word_Mean]</p></div><div id=tablecontainer><table id=sampletable style='border-top: #888888 1px solid; border-right: #888888 1px solid; width: 100%; border-bottom: #888888 1px solid; border-left: #888888 1px solid' cellSpacing=0 cellPadding=0><tbody><tr><td class=tableheader><strong>ENGLISH</strong></td><td class=tableheader><strong>TÜRKÇE (TURKISH)</strong></td></tr>"
                 ' UCase follows the current culture, and under Turkish "file" becomes "FİLE"; this
                 ' turns it back into "FILE".
-                wbFront = Replace(wbFront, "[Big_Word]", currentGruptipi.WordID & " - " & Replace(UCase(currentGruptipi.Word), "İ", "I"))
-                wbFront = Replace(wbFront, "[Small_Word]", currentGruptipi.Word)
-                wbFront = Replace(wbFront, "[Word_Pron]", currentGruptipi.Pronunciation)
-                wbFront = Replace(wbFront, "[Word_Type]", currentGruptipi.Type)
-                wbFront = Replace(wbFront, "[Word_Mean]", currentGruptipi.Meaning)
+                wbFront = Replace(wbFront, "[Big_Word]", currentWord.WordID & " - " & Replace(UCase(currentWord.Word), "İ", "I"))
+                wbFront = Replace(wbFront, "[Small_Word]", currentWord.Word)
+                wbFront = Replace(wbFront, "[Word_Pron]", currentWord.Pronunciation)
+                wbFront = Replace(wbFront, "[Word_Type]", currentWord.Type)
+                wbFront = Replace(wbFront, "[Word_Mean]", currentWord.Meaning)
                 ' Starts at 1, so the first example row gets "maintdeven" and the rows then
                 ' alternate.
                 Dim intTabloSayi As Integer = 1
-                Dim strTriKarisik As String = ""
-                Dim strKТrbasi As String = ""
-                For x As Long = 0 To currentGruptipi.Details.Count - 1
+                Dim strRowClass As String = ""
+                Dim strEkstraEtiket As String = ""
+                For x As Long = 0 To currentWord.Details.Count - 1
                     ' Type "7" rows go into the example table; every other type goes to the extra
                     ' section.
-                    If currentGruptipi.Details(x).Type = "7" Then 'its a table row
+                    If currentWord.Details(x).Type = "7" Then 'its a table row
                         If intTabloSayi Mod 2 <> 0 Then
-                            strTriKarisik = "maintdeven"
+                            strRowClass = "maintdeven"
                         Else
-                            strTriKarisik = "maintdodd"
+                            strRowClass = "maintdodd"
                         End If
                         ' clearSpeachText drops tags, double quotes and line breaks and escapes
                         ' single quotes, because the text sits in a single-quoted script string
                         ' inside a double-quoted onclick attribute.
-                        wbFront &= "<tr><td class=" & strTriKarisik & "><div onclick="" speechText('" & clearSpeachText(currentGruptipi.Details(x).English) & "')"" class=bgSpeaker>" & currentGruptipi.Details(x).English & "</div></td><td class=" & strTriKarisik & ">" & currentGruptipi.Details(x).Turkish & "</td></tr>"
+                        wbFront &= "<tr><td class=" & strRowClass & "><div onclick="" speechText('" & clearSpeachText(currentWord.Details(x).English) & "')"" class=bgSpeaker>" & currentWord.Details(x).English & "</div></td><td class=" & strRowClass & ">" & currentWord.Details(x).Turkish & "</td></tr>"
                         intTabloSayi += 1
                     Else
                         ' A type not listed here keeps the label of the previous extra row, or an
                         ' empty label if none came before.
-                        Select Case currentGruptipi.Details(x).Type 'different details to show
+                        Select Case currentWord.Details(x).Type 'different details to show
                             Case "1"
-                                strKТrbasi = "SYNONYM"
+                                strEkstraEtiket = "SYNONYM"
                             Case "2"
-                                strKТrbasi = "ANTONYM"
+                                strEkstraEtiket = "ANTONYM"
                             Case "3"
-                                strKТrbasi = "ADJECTIVE"
+                                strEkstraEtiket = "ADJECTIVE"
                             Case "4"
-                                strKТrbasi = "ADVERB"
+                                strEkstraEtiket = "ADVERB"
                             Case "5"
-                                strKТrbasi = "NOUN"
+                                strEkstraEtiket = "NOUN"
                             Case "6"
-                                strKТrbasi = "VERB"
+                                strEkstraEtiket = "VERB"
                             Case "8"
-                                strKТrbasi = "PHRASAL VERB"
+                                strEkstraEtiket = "PHRASAL VERB"
                         End Select
                         ' Extras from all words in the group are collected here and shown once,
                         ' after all the tables.
-                        strEkstra &= "<p><span class='extratag'>" & strKТrbasi & " :</span> " & currentGruptipi.Details(x).English & " (" & currentGruptipi.Details(x).Turkish & ") </p>"
+                        strEkstra &= "<p><span class='extratag'>" & strEkstraEtiket & " :</span> " & currentWord.Details(x).English & " (" & currentWord.Details(x).Turkish & ") </p>"
                     End If
                 Next
                 wbFront &= "</tbody></table></div>"
 
                 '####################################exp part
-                For s As Integer = 0 To currentGruptipi.Explanations.Count - 1
+                For s As Integer = 0 To currentWord.Explanations.Count - 1
                     ' Each explanation gets its own block, which repeats the word header.
-                    Dim wbFR As String = "<div id='word'><p><span class='bld_red'>[WORD] </span><span class='bld'>( [W_PRO] )</span> : <span class='wordtype'>( [W_TYPE] )</span> [W_MEAN]</p></div><div id='aciklama'><p>[W_EXP]</p></div>"
-                    wbFR = Replace(wbFR, "[WORD]", currentGruptipi.Word)
-                    wbFR = Replace(wbFR, "[W_PRO]", currentGruptipi.Pronunciation)
-                    wbFR = Replace(wbFR, "[W_TYPE]", currentGruptipi.Type)
-                    wbFR = Replace(wbFR, "[W_MEAN]", currentGruptipi.Meaning)
-                    wbFR = Replace(wbFR, "[W_EXP]", currentGruptipi.Explanations(s).Aciklama)
-                    wbRear &= wbFR
+                    Dim wbExpBlock As String = "<div id='word'><p><span class='bld_red'>[WORD] </span><span class='bld'>( [W_PRO] )</span> : <span class='wordtype'>( [W_TYPE] )</span> [W_MEAN]</p></div><div id='aciklama'><p>[W_EXP]</p></div>"
+                    wbExpBlock = Replace(wbExpBlock, "[WORD]", currentWord.Word)
+                    wbExpBlock = Replace(wbExpBlock, "[W_PRO]", currentWord.Pronunciation)
+                    wbExpBlock = Replace(wbExpBlock, "[W_TYPE]", currentWord.Type)
+                    wbExpBlock = Replace(wbExpBlock, "[W_MEAN]", currentWord.Meaning)
+                    wbExpBlock = Replace(wbExpBlock, "[W_EXP]", currentWord.Explanations(s).Aciklama)
+                    wbRear &= wbExpBlock
                 Next
             Next
         Next
@@ -192,50 +192,50 @@ Public Class TestData
     ''' Builds the same wbDetail content as loadDetails, but leaves wbExp unchanged.
     ''' </summary>
     Private Sub loadExp()
-        Dim currentGruptipi As lstWords
+        Dim currentWord As lstWords
         Dim wbsonuc As String
         Dim strEkstra As String = "<div id='ekstra'>"
         Dim wbFront As String = ""
         For i As Integer = CInt(cbWGID.Text) To CInt(cbWGID.Text)
             getWordDetails(i)
             For z As Integer = 0 To mWords.Count - 1
-                currentGruptipi = mWords(z)
+                currentWord = mWords(z)
                 wbFront &= "<p class=headerword>[Big_Word]</p><div id=word><p><span class=bld_red>[Small_Word] </span><span class=bld>( [Word_Pron] )</span> : <span class=wordtype>( [Word_Type] )</span> [Word_Mean]</p></div><div id=tablecontainer><table id=sampletable style='border-top: #888888 1px solid; border-right: #888888 1px solid; width: 100%; border-bottom: #888888 1px solid; border-left: #888888 1px solid' cellSpacing=0 cellPadding=0><tbody><tr><td class=tableheader><strong>ENGLISH</strong></td><td class=tableheader><strong>TÜRKÇE (TURKISH)</strong></td></tr>"
-                wbFront = Replace(wbFront, "[Big_Word]", currentGruptipi.WordID & " - " & Replace(UCase(currentGruptipi.Word), "İ", "I"))
-                wbFront = Replace(wbFront, "[Small_Word]", currentGruptipi.Word)
-                wbFront = Replace(wbFront, "[Word_Pron]", currentGruptipi.Pronunciation)
-                wbFront = Replace(wbFront, "[Word_Type]", currentGruptipi.Type)
-                wbFront = Replace(wbFront, "[Word_Mean]", currentGruptipi.Meaning)
+                wbFront = Replace(wbFront, "[Big_Word]", currentWord.WordID & " - " & Replace(UCase(currentWord.Word), "İ", "I"))
+                wbFront = Replace(wbFront, "[Small_Word]", currentWord.Word)
+                wbFront = Replace(wbFront, "[Word_Pron]", currentWord.Pronunciation)
+                wbFront = Replace(wbFront, "[Word_Type]", currentWord.Type)
+                wbFront = Replace(wbFront, "[Word_Mean]", currentWord.Meaning)
                 Dim intTabloSayi As Integer = 1
-                Dim strTriKarisik As String = ""
-                Dim strKТrbasi As String = ""
-                For x As Long = 0 To currentGruptipi.Details.Count - 1
-                    If currentGruptipi.Details(x).Type = "7" Then 'its a table row
+                Dim strRowClass As String = ""
+                Dim strEkstraEtiket As String = ""
+                For x As Long = 0 To currentWord.Details.Count - 1
+                    If currentWord.Details(x).Type = "7" Then 'its a table row
                         If intTabloSayi Mod 2 <> 0 Then
-                            strTriKarisik = "maintdeven"
+                            strRowClass = "maintdeven"
                         Else
-                            strTriKarisik = "maintdodd"
+                            strRowClass = "maintdodd"
                         End If
-                        wbFront &= "<tr><td class=" & strTriKarisik & "><div onclick="" speechText('" & clearSpeachText(currentGruptipi.Details(x).English) & "')"" class=bgSpeaker>" & currentGruptipi.Details(x).English & "</div></td><td class=" & strTriKarisik & ">" & currentGruptipi.Details(x).Turkish & "</td></tr>"
+                        wbFront &= "<tr><td class=" & strRowClass & "><div onclick="" speechText('" & clearSpeachText(currentWord.Details(x).English) & "')"" class=bgSpeaker>" & currentWord.Details(x).English & "</div></td><td class=" & strRowClass & ">" & currentWord.Details(x).Turkish & "</td></tr>"
                         intTabloSayi += 1
                     Else
-                        Select Case currentGruptipi.Details(x).Type 'different details to show
+                        Select Case currentWord.Details(x).Type 'different details to show
                             Case "1"
-                                strKТrbasi = "SYNONYM"
+                                strEkstraEtiket = "SYNONYM"
                             Case "2"
-                                strKТrbasi = "ANTONYM"
+                                strEkstraEtiket = "ANTONYM"
                             Case "3"
-                                strKТrbasi = "ADJECTIVE"
+                                strEkstraEtiket = "ADJECTIVE"
                             Case "4"
-                                strKТrbasi = "ADVERB"
+                                strEkstraEtiket = "ADVERB"
                             Case "5"
-                                strKТrbasi = "NOUN"
+                                strEkstraEtiket = "NOUN"
                             Case "6"
-                                strKТrbasi = "VERB"
+                                strEkstraEtiket = "VERB"
                             Case "8"
-                                strKТrbasi = "PHRASAL VERB"
+                                strEkstraEtiket = "PHRASAL VERB"
                         End Select
-                        strEkstra &= "<p><span class='extratag'>" & strKТrbasi & " :</span> " & currentGruptipi.Details(x).English & " (" & currentGruptipi.Details(x).Turkish & ") </p>"
+                        strEkstra &= "<p><span class='extratag'>" & strEkstraEtiket & " :</span> " & currentWord.Details(x).English & " (" & currentWord.Details(x).Turkish & ") </p>"
                     End If
                 Next
                 wbFront &= "</tbody></table></div>"
