@@ -357,7 +357,7 @@ Public Class FlashCards
             .Rows(1).AllowMerging = True
             .SetCellStyle(1, 1, .Styles("wc"))
 
-            Me.FG_Picture(3, .Cols("label").Index) = "# " & "20/20"
+            Me.FG_Picture(3, .Cols("label").Index) = "# 20/20"
 
             .Left = Me.FG_WordList.Left + Me.FG_WordList.Width + 15
 
@@ -550,13 +550,13 @@ Public Class FlashCards
             Me.FG_Picture.Width = Me.ClientSize.Width - (Me.FG_WordList.Left + Me.FG_WordList.Width + mBotMargin)
             Me.FG_Picture.Left = Me.FG_WordList.Left + Me.FG_WordList.Width + 15
 
-            Dim mLabelSize As Integer = 491
-            Dim startingColumnWidths As Integer = 297
+            Dim mFixedColsWidth As Integer = 491
+            Dim mLabelWidth As Integer = 297
             ' 491 is the sum of the fixed columns (11 + 130 + 100 + 100 + 130 + 20), so
             ' startMargin is the width left for the two spacers and the label. For a grid width of
             ' 900, startMargin is 409, each spacer is (409 - 297) / 2 = 56, and the label is 297.
-            Dim startMargin = Me.FG_Picture.Width - mLabelSize
-            Dim mColWidth = startingColumnWidths
+            Dim startMargin = Me.FG_Picture.Width - mFixedColsWidth
+            Dim mColWidth = mLabelWidth
             Dim mMargin As Integer = (startMargin - mColWidth) / 2
             ' When the width is too small for a 297 px label, the spacers shrink to 1 px and the
             ' label takes the rest less 2.
@@ -566,7 +566,7 @@ Public Class FlashCards
             End If
 
             Me.FG_Picture.Top = Me.FG_Navigation.Top + Me.FG_Navigation.Height + 15
-            Me.FG_Picture.Height = ClientSize.Height - (Me.FG_Picture.Top + 14 + 0)
+            Me.FG_Picture.Height = ClientSize.Height - (Me.FG_Picture.Top + 14)
             ' Row 1, the card area, takes all height not used by the fixed rows 0, 2, 3 and 4 (11
             ' + 12 + 50 + 9 = 82 px).
             Me.FG_Picture.Rows(1).Height = Me.FG_Picture.Height - (Me.FG_Picture.Rows(0).Height + Me.FG_Picture.Rows(2).Height + Me.FG_Picture.Rows(3).Height + Me.FG_Picture.Rows(4).Height)
@@ -688,18 +688,18 @@ Public Class FlashCards
                 ' deleted, so the extracted file exists only while it is being read.
                 mEntry.Extract(dataPath & "\" & mResim)
                 Dim fs As New System.IO.FileStream(dataPath & "\" & mResim, IO.FileMode.Open, System.IO.FileAccess.Read)
-                Dim returnValue As Image = Image.FromStream(fs)
+                Dim mSourceImage As Image = Image.FromStream(fs)
                 fs.Close()
                 System.IO.File.Delete(dataPath & "\" & mResim)
                 ' Drawing into a new Bitmap gives a surface Graphics.FromImage can always open.
                 ' The source image may have an indexed pixel format, which it cannot.
-                Dim mBmp As New Bitmap(returnValue.Width, returnValue.Height)
+                Dim mBmp As New Bitmap(mSourceImage.Width, mSourceImage.Height)
                 Dim mg As Graphics = Graphics.FromImage(mBmp)
-                mg.DrawImage(returnValue, 0, 0, returnValue.Width, returnValue.Height)
+                mg.DrawImage(mSourceImage, 0, 0, mSourceImage.Width, mSourceImage.Height)
                 Dim mFont As Font = New Font("Verdana", 100, FontStyle.Bold, GraphicsUnit.Pixel)
                 ' Alpha 35 of 255 keeps the red watermark faint over the picture.
                 Dim mColor As Color = Color.FromArgb(35, 255, 0, 0)
-                Dim mPoint As New Point(-220, returnValue.Height - 150)
+                Dim mPoint As New Point(-220, mSourceImage.Height - 150)
                 Dim mBrush As SolidBrush = New SolidBrush(mColor)
                 Dim mKimlikNo = mUserInfo.kimlikno
                 ' Len of Nothing is 0, so an empty or missing kimlikno, or one of six characters
@@ -714,20 +714,20 @@ Public Class FlashCards
                 mg.RotateTransform(33)
 
                 Dim mFont2 As Font
-                Dim mrg As String = "copyright© Contoso Eğitim. Tüm Hakları Saklıdır."
+                Dim mCopyright As String = "copyright© Contoso Eğitim. Tüm Hakları Saklıdır."
                 mFont2 = New Font("Arial", 14, FontStyle.Regular, GraphicsUnit.Pixel)
-                Dim stringSize As SizeF = mg.MeasureString(mrg, mFont2)
+                Dim stringSize As SizeF = mg.MeasureString(mCopyright, mFont2)
                 ' The grey box is 8 px wider and 4 px taller than the measured text and touches
                 ' the bottom-right corner. For an 800x600 image and 300x17 text, the box starts at
                 ' (492, 579) and is 308x21; the text starts at (500, 583).
-                mg.FillRectangle(New SolidBrush(Color.FromArgb(255, 200, 200, 200)), returnValue.Width - stringSize.Width - 8, returnValue.Height - stringSize.Height - 4, stringSize.Width + 8, stringSize.Height + 4)
+                mg.FillRectangle(New SolidBrush(Color.FromArgb(255, 200, 200, 200)), mSourceImage.Width - stringSize.Width - 8, mSourceImage.Height - stringSize.Height - 4, stringSize.Width + 8, stringSize.Height + 4)
 
-                mPoint = New Point(returnValue.Width - stringSize.Width, returnValue.Height - stringSize.Height)
+                mPoint = New Point(mSourceImage.Width - stringSize.Width, mSourceImage.Height - stringSize.Height)
                 mColor = Color.FromArgb(255, 0, 0, 0)
                 mBrush = New SolidBrush(mColor)
-                mg.DrawString(mrg, mFont2, mBrush, mPoint)
+                mg.DrawString(mCopyright, mFont2, mBrush, mPoint)
                 mg.Dispose()
-                returnValue.Dispose()
+                mSourceImage.Dispose()
 
                 ' The card picture is the background of the merged "wc" cell. Replacing the
                 ' style's image updates the card without touching the cell.
@@ -741,9 +741,9 @@ Public Class FlashCards
         myZip.Close()
 
         'html
-        Dim strJs As String
+        Dim strContent As String
         Dim strHtml As String
-        Dim strJsFiles As String = "<div id='ekstra'>"
+        Dim strEkstra As String = "<div id='ekstra'>"
         Dim strHtmlHeader As String = "<p class=headerword>[Big_Word]</p>" & "<div id=word><p><span class=bld_red>[Small_Word] </span>" & "<span class=bld>( [Word_Pron] )</span> : <span class=wordtype>( [Word_Type] )</span> [Word_Mean]" & "</p></div>" & "<div id=tablecontainer><table id=sampletable style='border-top: #888888 1px solid; border-right: #888888 1px solid; width: 100%; border-bottom: #888888 1px solid; border-left: #888888 1px solid' cellSpacing=0 cellPadding=0><tbody>" & "<tr><td class=tableheader><strong>ENGLISH</strong></td>" & "<td class=tableheader><strong>TÜRKÇE (TURKISH)</strong></td></tr>"
         strHtml = strHtmlHeader
 
@@ -807,23 +807,23 @@ Public Class FlashCards
                             mCatstr = "PHRASAL VERB"
 
                     End Select
-                    strJsFiles = strJsFiles & "<p><span class='extratag'>" & mCatstr & " :</span> " & mWord.Details(j).English & " (" & mWord.Details(j).Turkish & ") </p>"
+                    strEkstra = strEkstra & "<p><span class='extratag'>" & mCatstr & " :</span> " & mWord.Details(j).English & " (" & mWord.Details(j).Turkish & ") </p>"
 
             End Select
         Next
         strHtml = strHtml & "</tbody></table></div>"
         ' When no detail produced an extra line, the div never got content and is dropped
         ' entirely.
-        If strJsFiles <> "<div id='ekstra'>" Then
-            strJsFiles = strJsFiles & "</div>"
+        If strEkstra <> "<div id='ekstra'>" Then
+            strEkstra = strEkstra & "</div>"
         Else
-            strJsFiles = ""
+            strEkstra = ""
         End If
 
-        strJs = strHtml & strJsFiles
+        strContent = strHtml & strEkstra
         ' This needs the page loaded in webBack to contain an element with id "content". That is
         ' why showNewWord calls loadWordData only after webContentLoaded is set.
-        webBack.Document.GetElementById("content").InnerHtml = strJs
+        webBack.Document.GetElementById("content").InnerHtml = strContent
         ' Each new word starts on the front of the card, with the back hidden and tab 1 active.
         Me.webBack.Visible = False
 
