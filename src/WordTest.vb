@@ -84,10 +84,7 @@ Public Class WordTest
             wordNode.SetAttribute("anlami", clearText(mWords(mWordsIndex(mX)).Meaning))
 
             '' cevapları yerleştiriliyor.
-            Dim optList() As String
-            ReDim optList(0)
-            optList = mWordsIndex
-            optList = RemoveAt(optList, mX)
+            Dim optList() As String = RemoveAt(mWordsIndex, mX)
             RandomizeArray(optList)
 
             ' Grows or trims the distractor list to 14 entries, matching the 7 x 2 option slots in
@@ -97,8 +94,7 @@ Public Class WordTest
             optList(0) = mWordsIndex(mX)
             RandomizeArray(optList)
 
-            Dim optionsNode As XmlElement = Nothing
-            optionsNode = wordNode.AppendChild(questionXML.CreateElement("Options"))
+            Dim optionsNode As XmlElement = wordNode.AppendChild(questionXML.CreateElement("Options"))
 
             optionsNode.SetAttribute("optlist", String.Join(",", optList))
 
@@ -281,13 +277,11 @@ Public Class WordTest
             .SetCellStyle(4, .Cols("right").Index, .Styles("rightbottom"))
 
             '' Kelime alanın birleştiriyoruz.
-            Dim cran As CellRange
             ' Every cell from column 1 to 7 gets the same text so that AllowMergingEnum.Free can
             ' merge them into one area. panelTest is later placed on that area.
-            cran = .GetCellRange(1, 1, 1, 7)
-            .SetData(cran, "wc")
+            .SetData(.GetCellRange(1, 1, 1, 7), "wc")
 
-            CType(.Rows(1), C1.Win.C1FlexGrid.RowCol).AllowMerging = True
+            .Rows(1).AllowMerging = True
             .SetCellStyle(1, 1, .Styles("wc"))
 
             FG_Picture.SetData(3, .Cols("label").Index, "# 20/20")
@@ -298,7 +292,7 @@ Public Class WordTest
         ''##################################################
         '' Soları listeliyoruz.
         Dim mySNL As XmlNodeList
-        mySNL = CType(questionXML.SelectSingleNode("ObtaVio").SelectSingleNode("MegaWords"), XmlElement).SelectNodes("Words")
+        mySNL = questionXML.SelectSingleNode("ObtaVio").SelectSingleNode("MegaWords").SelectNodes("Words")
 
         '' Cevap : Soruların yerleştirildiği sağdaki değerlendirme alanı.
         With gPaper
@@ -345,7 +339,7 @@ Public Class WordTest
 
             ' The id column stays hidden. Only the question number, answer state, and result
             ' columns are shown.
-            CType(.Cols("id"), C1.Win.C1FlexGrid.RowCol).Visible = False
+            .Cols("id").Visible = False
         End With
 
         ''#################################################
@@ -493,19 +487,19 @@ Public Class WordTest
             Case 1
                 Me.PBigSound.Visible = True
                 Me.LbPronon.Visible = True
-                Me.LbEngWord.Location = New Point(88 + 0, 14)
+                Me.LbEngWord.Location = New Point(88, 14)
                 Me.gTest.Visible = True
                 Me.panelText.Visible = False
             Case 2
                 Me.PBigSound.Visible = False
                 Me.LbPronon.Visible = False
-                Me.LbEngWord.Location = New Point(25 + 0, 25)
+                Me.LbEngWord.Location = New Point(25, 25)
                 Me.gTest.Visible = True
                 Me.panelText.Visible = False
             Case 3
                 Me.PBigSound.Visible = False
                 Me.LbPronon.Visible = False
-                Me.LbEngWord.Location = New Point(25 + 0, 25)
+                Me.LbEngWord.Location = New Point(25, 25)
                 Me.gTest.Visible = False
                 Me.panelText.Visible = True
             Case 4
@@ -807,21 +801,21 @@ Public Class WordTest
 
             FG_Picture.Width = gPaper.Left - 30
 
-            Dim leftWidth As Integer = 482
-            Dim rightWidth As Integer = 297
+            Dim fixedWidth As Integer = 482
+            Dim fullLabelWidth As Integer = 297
 
             ' 482 is the sum of the fixed columns: left 11 + prev 130 + leftcurve 100 + rightcurve
             ' 100 + next 130 + right 11. The remainder goes to the label and the two spacer
             ' columns. With a width of 800, scpWidth is 318, and each spacer gets (318 - 297) / 2
             ' = 10.
-            Dim scpWidth As Integer = FG_Picture.Width - leftWidth
+            Dim scpWidth As Integer = FG_Picture.Width - fixedWidth
 
-            Dim labelWidth As Integer = rightWidth
-            Dim scpxeLeft As Integer = (scpWidth - labelWidth) / 2
+            Dim labelWidth As Integer = fullLabelWidth
+            Dim scpMargin As Integer = (scpWidth - labelWidth) / 2
             ' When there is no room left for the 297-wide label, the spacers drop to 1 each and
             ' the label takes what remains.
-            If scpxeLeft < 1 Then
-                scpxeLeft = 1
+            If scpMargin < 1 Then
+                scpMargin = 1
                 labelWidth = scpWidth - 2
             End If
 
@@ -832,9 +826,9 @@ Public Class WordTest
             ' grid's height.
             FG_Picture.Rows(1).Height = FG_Picture.Height - (FG_Picture.Rows(0).Height + FG_Picture.Rows(2).Height + FG_Picture.Rows(3).Height + FG_Picture.Rows(4).Height)
 
-            FG_Picture.Cols("scpleft").Width = scpxeLeft
+            FG_Picture.Cols("scpleft").Width = scpMargin
             FG_Picture.Cols("label").Width = labelWidth
-            FG_Picture.Cols("scpright").Width = scpxeLeft
+            FG_Picture.Cols("scpright").Width = scpMargin
 
             ' panelTest is laid over the row-1 cell at (1, 1). Row 1's cells share the "wc" value,
             ' so free merging joins them into one cell.
@@ -978,7 +972,6 @@ Public Class WordTest
                     '' Yeni koordinatları alıyoruz.
 
                     Dim mRow, mCol As Integer
-                    mRow = -1
                     mCol = -1
 
                     mRow = .MouseRow
