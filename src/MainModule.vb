@@ -388,17 +388,13 @@ Module MainModule
         mSystemInfo.IPAdress = GetExternalIp()
 
         Dim wmi As New clsWMI()
-        Dim objC As clsWMI
-
-        objC = wmi
-        mSystemInfo.ComputerName = objC.ComputerName
-        mSystemInfo.Manufacturer = objC.Manufacturer
-        mSystemInfo.Model = objC.Model
-        mSystemInfo.OsName = objC.OsName
-        mSystemInfo.OSVersion = objC.OSVersion
-        mSystemInfo.SystemType = objC.SystemType
-        mSystemInfo.TotalPhysicalMemory = objC.TotalPhysicalMemory
-        objC = Nothing
+        mSystemInfo.ComputerName = wmi.ComputerName
+        mSystemInfo.Manufacturer = wmi.Manufacturer
+        mSystemInfo.Model = wmi.Model
+        mSystemInfo.OsName = wmi.OsName
+        mSystemInfo.OSVersion = wmi.OSVersion
+        mSystemInfo.SystemType = wmi.SystemType
+        mSystemInfo.TotalPhysicalMemory = wmi.TotalPhysicalMemory
 
         Dim cntr As Integer = 0
         Try
