@@ -8,7 +8,7 @@ Module DatabaseModule
     Dim mConnectionTryCount As Integer = 0
     Public Sub prepareDatabase()
         If Not IO.Directory.Exists(dataPath) Then
-            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ObtaVio\Data")
+            IO.Directory.CreateDirectory(dataPath)
         End If
 
         DBFile = dataPath + "\ObtaVioWords.db3"
@@ -92,7 +92,7 @@ Module DatabaseModule
                 mQuery = "Select MAX(ModifyDate) As LastDate From word_explanations;"
         End Select
 
-        Dim cmd As New SQLiteCommand(mQuery, DatabaseModule.dbConnection)
+        Dim cmd As New SQLiteCommand(mQuery, dbConnection)
         Dim dr As SQLiteDataReader = cmd.ExecuteReader()
         While dr.Read()
             mData.word_last_modify_date = dr(0) & ""
@@ -225,10 +225,10 @@ Module DatabaseModule
     Private Sub update_DBProgressChanged(sender As Object, e As System.Net.DownloadProgressChangedEventArgs)
         Dim rBytes As Double
         Dim tBytes As Double
-        rBytes = CDbl(Double.Parse(e.BytesReceived.ToString))
-        tBytes = CDbl(Double.Parse(e.TotalBytesToReceive.ToString))
+        rBytes = e.BytesReceived
+        tBytes = e.TotalBytesToReceive
         Dim perc = (rBytes / tBytes) * 100
-        If tBytes > 0 Then Login.pgBar.Value = Integer.Parse(Math.Truncate(perc).ToString)
+        If tBytes > 0 Then Login.pgBar.Value = CInt(Math.Truncate(perc))
     End Sub
 
     Private Sub update_DBDownloadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs)
@@ -241,7 +241,7 @@ Module DatabaseModule
             Dim zip As New C1ZipFile()
             Try
                 zip.Open(databaseZipFile)
-                zip.Entries("ObtaVioWords.db3").Extract(dataPath & "\ObtaVioWords.db3")
+                zip.Entries("ObtaVioWords.db3").Extract(DBFile)
                 zip.Close()
                 zip = Nothing
                 IO.File.Delete(databaseZipFile)
@@ -270,7 +270,7 @@ Module DatabaseModule
         'Get Lessons..
         Dim lessonCounter As Integer = 0
         mQuery = "Select WordsGrupID,COUNT(WordID) As WordCount From words Where Silindi=0 Group By WordsGrupID Order By WordsGrupID;"
-        Dim cmd As New SQLiteCommand(mQuery, DatabaseModule.dbConnection)
+        Dim cmd As New SQLiteCommand(mQuery, dbConnection)
         Dim drLesson As SQLiteDataReader = cmd.ExecuteReader()
         While drLesson.Read()
             Dim lItem As New lstLessons
@@ -295,7 +295,7 @@ Module DatabaseModule
         'Get Words...
         mQuery = "Select * From words Where Silindi=0 And WordsGrupID=" & mWordGroupID & " Order By WordsGrupID,Word;"
         AddLog(mQuery)
-        Dim cmd As New SQLiteCommand(mQuery, DatabaseModule.dbConnection)
+        Dim cmd As New SQLiteCommand(mQuery, dbConnection)
         Dim drWords As SQLiteDataReader = cmd.ExecuteReader()
         While drWords.Read()
             'Setup mWord
@@ -313,7 +313,7 @@ Module DatabaseModule
             Dim mDetails() As lstWordsDetails = Nothing
             detailsCounter = 0
             mQuery = "Select * From words_details Where Silindi=0 And WordID=" & drWords("WordID") & ";"
-            Dim cmdDetail As New SQLiteCommand(mQuery, DatabaseModule.dbConnection)
+            Dim cmdDetail As New SQLiteCommand(mQuery, dbConnection)
             Dim drDetails As SQLiteDataReader = cmdDetail.ExecuteReader()
             While drDetails.Read()
                 Dim mDetail As New lstWordsDetails
@@ -334,7 +334,7 @@ Module DatabaseModule
             Dim mExplanations() As lstWordsExplanations = Nothing
             explanationsCounter = 0
             mQuery = "Select * From word_explanations Where Silindi=0 And WordID=" & drWords("WordID") & " Order By SiraNo;"
-            Dim cmdExplanations As New SQLiteCommand(mQuery, DatabaseModule.dbConnection)
+            Dim cmdExplanations As New SQLiteCommand(mQuery, dbConnection)
             Dim drExp As SQLiteDataReader = cmdExplanations.ExecuteReader()
             While drExp.Read()
                 Dim mExplanation As New lstWordsExplanations
@@ -371,7 +371,7 @@ Module DatabaseModule
         dr.Close()
     End Function
 
-    Public Function checkIfFileExit(ByVal mType As String, ByVal mFileName As String) As Boolean
+    Public Function checkIfFileExists(ByVal mType As String, ByVal mFileName As String) As Boolean
         Dim mQuery As String = ""
         Dim dr As SQLiteDataReader
         'Find explanation that uses the file
@@ -393,6 +393,6 @@ Module DatabaseModule
         End While
         dr.Close()
 
-        checkIfFileExit = Not lastWordExpID = ""
+        checkIfFileExists = Not lastWordExpID = ""
     End Function
 End Module
