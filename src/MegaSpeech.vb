@@ -70,25 +70,25 @@ Public Class MegaSpeech
         myZip = New C1.C1Zip.C1ZipFile
         myZip.Password = mDataPass
         myZip.Open(dataFile)
-        Dim e As C1.C1Zip.C1ZipEntry = myZip.Entries.Item(mMegaSpeechFile)
+        Dim mEntry As C1.C1Zip.C1ZipEntry = myZip.Entries.Item(mMegaSpeechFile)
 
-        If e Is Nothing = False Then
-            mSwfFileName = dataPath & "\" & mMegaSpeechFile
+        If mEntry IsNot Nothing Then
+            mExtractedFileName = dataPath & "\" & mMegaSpeechFile
             ' Extraction must finish before Navigate, since the browser loads the file from disk.
-            e.Extract(mSwfFileName)
-            WebMegaSpeech.Navigate(mSwfFileName)
+            mEntry.Extract(mExtractedFileName)
+            WebMegaSpeech.Navigate(mExtractedFileName)
         Else
             WebMegaSpeech.Navigate("")
         End If
         myZip.Close()
     End Sub
-    Dim mSwfFileName As String
+    Dim mExtractedFileName As String
     
     Private Sub WebMegaSpeech_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebMegaSpeech.DocumentCompleted
-        If mSwfFileName IsNot Nothing Then System.IO.File.Delete(mSwfFileName)
+        If mExtractedFileName IsNot Nothing Then System.IO.File.Delete(mExtractedFileName)
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
         loadWordData()
     End Sub
 
