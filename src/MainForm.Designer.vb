@@ -126,7 +126,7 @@ Partial Class MainForm
         Me.lbName = New System.Windows.Forms.Label()
         Me.btnTestAllData = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnTestData = New System.Windows.Forms.Button()
         Me.lbTemsilcilik = New System.Windows.Forms.Label()
         Me.lbTeacher = New System.Windows.Forms.Label()
         Me.lbEgitmenCaption = New System.Windows.Forms.Label()
@@ -221,7 +221,7 @@ Partial Class MainForm
         Me.InfoPanel.Panel2.BackColor = System.Drawing.Color.LightSlateGray
         Me.InfoPanel.Panel2.Controls.Add(Me.btnTestAllData)
         Me.InfoPanel.Panel2.Controls.Add(Me.Panel1)
-        Me.InfoPanel.Panel2.Controls.Add(Me.Button1)
+        Me.InfoPanel.Panel2.Controls.Add(Me.btnTestData)
         Me.InfoPanel.Panel2.Controls.Add(Me.lbTemsilcilik)
         Me.InfoPanel.Panel2.Controls.Add(Me.lbTeacher)
         Me.InfoPanel.Panel2.Controls.Add(Me.lbEgitmenCaption)
@@ -441,15 +441,15 @@ Partial Class MainForm
         Me.Panel1.Size = New System.Drawing.Size(200, 14)
         Me.Panel1.TabIndex = 10
         '
-        'Button1
+        'btnTestData
         '
-        Me.Button1.Location = New System.Drawing.Point(68, 82)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Button1"
-        Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
+        Me.btnTestData.Location = New System.Drawing.Point(68, 82)
+        Me.btnTestData.Name = "btnTestData"
+        Me.btnTestData.Size = New System.Drawing.Size(75, 23)
+        Me.btnTestData.TabIndex = 9
+        Me.btnTestData.Text = "Button1"
+        Me.btnTestData.UseVisualStyleBackColor = True
+        Me.btnTestData.Visible = False
         '
         'lbTemsilcilik
         '
@@ -1887,7 +1887,7 @@ Partial Class MainForm
     Friend WithEvents lbYeniSifreTekrar As System.Windows.Forms.Label
     Friend WithEvents txtYeniSifre As System.Windows.Forms.TextBox
     Friend WithEvents lbYeniSifre As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnTestData As System.Windows.Forms.Button
     Friend WithEvents activeFCTask As C1.Win.C1Tile.Template
     Friend WithEvents activeWordTestTask As C1.Win.C1Tile.Template
 End Class

@@ -24,7 +24,7 @@ Partial Public Class MainForm
     Private mFileName As String
     Private mToplamDosyaSayisi As Integer
     Private mIslenenDosyaSayisi As Integer
-    Private panelAplha As Integer = 0
+    Private panelAlpha As Integer = 0
     ''' <summary>
     ''' myZip is Nothing until code assigns it, so any use must assign it first or check for
     ''' Nothing.
@@ -243,7 +243,7 @@ Partial Public Class MainForm
         Me.Hide()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub btnTestData_Click(sender As Object, e As EventArgs) Handles btnTestData.Click
         TestData.Show()
         Me.Hide()
     End Sub

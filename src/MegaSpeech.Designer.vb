@@ -31,7 +31,7 @@ Partial Class MegaSpeech
         Me.lbl_Title = New System.Windows.Forms.Label()
         Me.lbl_userName = New System.Windows.Forms.Label()
         Me.lbl_welcome = New System.Windows.Forms.Label()
-        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.listExercises = New System.Windows.Forms.ListBox()
         CType(Me.FG_Navigation, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelTitle.SuspendLayout()
         CType(Me.pictureBox_MenuButton, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -149,23 +149,23 @@ Partial Class MegaSpeech
         Me.lbl_welcome.TabIndex = 1
         Me.lbl_welcome.Text = "Merhaba"
         '
-        'ListBox1
+        'listExercises
         '
-        Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Right
-        Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Items.AddRange(New Object() {"l1gr1-a.swf", "l1gr2-a.swf", "l1se1-a.swf", "l1se2-a.swf", "l1se3-a.swf", "l1se4-a.swf", "l1se5-a.swf", "l1se6-a.swf", "l1ys1-a.swf", "l1ys2-a.swf", "l1ys3-a.swf", "l1ys4-a.swf", "l1ys5-a.swf", "l1ys6-a.swf", "l1ys7-a.swf", "l1ys8-a.swf", "l1ys9-a.swf", "l1ys10-a.swf", "l1ys11-a.swf", "l1ys12-a.swf", "l1ys13-a.swf", "l1ys14-a.swf", "l1ys15-a.swf", "l1ys16-a.swf", "l1ys17-a.swf", "l1ys18-a.swf", "l1ys19-a.swf", "l1ys20-a.swf", "l1ys21-a.swf"})
-        Me.ListBox1.Location = New System.Drawing.Point(897, 72)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(138, 500)
-        Me.ListBox1.TabIndex = 23
-        Me.ListBox1.Visible = False
+        Me.listExercises.Dock = System.Windows.Forms.DockStyle.Right
+        Me.listExercises.FormattingEnabled = True
+        Me.listExercises.Items.AddRange(New Object() {"l1gr1-a.swf", "l1gr2-a.swf", "l1se1-a.swf", "l1se2-a.swf", "l1se3-a.swf", "l1se4-a.swf", "l1se5-a.swf", "l1se6-a.swf", "l1ys1-a.swf", "l1ys2-a.swf", "l1ys3-a.swf", "l1ys4-a.swf", "l1ys5-a.swf", "l1ys6-a.swf", "l1ys7-a.swf", "l1ys8-a.swf", "l1ys9-a.swf", "l1ys10-a.swf", "l1ys11-a.swf", "l1ys12-a.swf", "l1ys13-a.swf", "l1ys14-a.swf", "l1ys15-a.swf", "l1ys16-a.swf", "l1ys17-a.swf", "l1ys18-a.swf", "l1ys19-a.swf", "l1ys20-a.swf", "l1ys21-a.swf"})
+        Me.listExercises.Location = New System.Drawing.Point(897, 72)
+        Me.listExercises.Name = "listExercises"
+        Me.listExercises.Size = New System.Drawing.Size(138, 500)
+        Me.listExercises.TabIndex = 23
+        Me.listExercises.Visible = False
         '
         'MegaSpeech
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1035, 572)
-        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.listExercises)
         Me.Controls.Add(Me.FG_Navigation)
         Me.Controls.Add(Me.PanelTitle)
         Me.Controls.Add(Me.WebMegaSpeech)
@@ -187,5 +187,5 @@ Partial Class MegaSpeech
     Private WithEvents lbl_Title As System.Windows.Forms.Label
     Private WithEvents lbl_userName As System.Windows.Forms.Label
     Private WithEvents lbl_welcome As System.Windows.Forms.Label
-    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents listExercises As System.Windows.Forms.ListBox
 End Class

@@ -88,7 +88,7 @@ Public Class MegaSpeech
         If mExtractedFileName IsNot Nothing Then System.IO.File.Delete(mExtractedFileName)
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub listExercises_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listExercises.SelectedIndexChanged
         loadWordData()
     End Sub
 

@@ -146,7 +146,7 @@ Public Class TaskScreenTests
     Public Sub TestDataFillsBothPanesForTheChosenGroup()
         Session.Run(Sub()
                         Session.SignedIn()
-                        Click(MainForm.Button1)
+                        Click(MainForm.btnTestData)
                         Dim data As ObtaVio.TestData = Application.OpenForms.OfType(Of ObtaVio.TestData)().Single()
                         Assert.Equal(12, data.cbWGID.Items.Count)
                         Assert.True(WaitFor(Function() Content(data.wbDetail) IsNot Nothing AndAlso Content(data.wbDetail).Contains("1 - APPLE")))
