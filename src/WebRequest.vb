@@ -15,7 +15,7 @@ Module WebRequest
         Dim postData As String
     End Structure
     'Function for synchronous (blocking) web requests
-    Public Function wRequest(ByVal URL As String, ByVal method As String, ByVal mContentType As String, ByVal POSTdata As String) As Object
+    Public Function wRequest(ByVal URL As String, ByVal method As String, ByVal mContentType As String, ByVal POSTdata As String) As resWebRequest
         Dim resReq As New resWebRequest
         Try
             Dim request As HttpWebRequest = CType(System.Net.WebRequest.Create(URL), HttpWebRequest)
