@@ -394,8 +394,7 @@ Public Class FlashCards
             .Cols("left").Style = .Styles("stylLeft")
             .Cols("right").Style = .Styles("stylRight")
 
-            ' Only visible columns count: 25 + 147 + 10 = 182, so the grid is 183 px wide and the
-            ' arrow buttons 173 px.
+            ' Only visible columns count.
             Dim totalWidth As Long = 0
             For i As Integer = 0 To .Cols.Count - 1
                 If .Cols(i).Visible Then totalWidth += .Cols(i).Width
@@ -540,8 +539,7 @@ Public Class FlashCards
 
             Dim mBotMargin As Integer = 235
             Me.btnBitir.Width = 120
-            ' The button is centred in the 235 px strip on the right. With a client width of 1079:
-            ' 1079 - 120 - 57.5 = 901.5, which converts to 902.
+            ' The button is centred in the 235 px strip on the right.
             Me.btnBitir.Left = Me.ClientSize.Width - Me.btnBitir.Width - ((mBotMargin - Me.btnBitir.Width) / 2)
             Me.btnBitir.Top = Me.ClientSize.Height - Me.btnBitir.Height - 15
 
@@ -553,8 +551,7 @@ Public Class FlashCards
             Dim mFixedColsWidth As Integer = 491
             Dim mLabelWidth As Integer = 297
             ' 491 is the sum of the fixed columns (11 + 130 + 100 + 100 + 130 + 20), so
-            ' startMargin is the width left for the two spacers and the label. For a grid width of
-            ' 900, startMargin is 409, each spacer is (409 - 297) / 2 = 56, and the label is 297.
+            ' startMargin is the width left for the two spacers and the label.
             Dim startMargin = Me.FG_Picture.Width - mFixedColsWidth
             Dim mColWidth = mLabelWidth
             Dim mMargin As Integer = (startMargin - mColWidth) / 2
@@ -718,8 +715,7 @@ Public Class FlashCards
                 mFont2 = New Font("Arial", 14, FontStyle.Regular, GraphicsUnit.Pixel)
                 Dim stringSize As SizeF = mg.MeasureString(mCopyright, mFont2)
                 ' The grey box is 8 px wider and 4 px taller than the measured text and touches
-                ' the bottom-right corner. For an 800x600 image and 300x17 text, the box starts at
-                ' (492, 579) and is 308x21; the text starts at (500, 583).
+                ' the bottom-right corner.
                 mg.FillRectangle(New SolidBrush(Color.FromArgb(255, 200, 200, 200)), mSourceImage.Width - stringSize.Width - 8, mSourceImage.Height - stringSize.Height - 4, stringSize.Width + 8, stringSize.Height + 4)
 
                 mPoint = New Point(mSourceImage.Width - stringSize.Width, mSourceImage.Height - stringSize.Height)

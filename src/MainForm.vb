@@ -25,18 +25,10 @@ Partial Public Class MainForm
     Private mToplamDosyaSayisi As Integer
     Private mIslenenDosyaSayisi As Integer
     Private panelAlpha As Integer = 0
-    ''' <summary>
-    ''' myZip is Nothing until code assigns it, so any use must assign it first or check for
-    ''' Nothing.
-    ''' </summary>
     Private myZip As C1ZipFile
     Private veriTabanindaDersYok As Boolean = False
 #End Region
 
-    ''' <summary>
-    ''' Every designer-created control stays Nothing until InitializeComponent runs, so any setup
-    ''' that touches them must come after this call.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -44,13 +36,7 @@ Partial Public Class MainForm
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' The Finally makes sure the base form still releases its own resources even if disposing
-        ' the container throws.
         Try
-            ' Only clean up on explicit disposal. When called from the finalizer, disposing is
-            ' False and other managed objects may already be finalized, so they must not be
-            ' touched. components stays Nothing when the designer added no component that needs a
-            ' container.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If

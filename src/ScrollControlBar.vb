@@ -55,9 +55,6 @@ Public Class ScrollControlBar
         If pm = True Then
             'see what controls need what
             For Each ctrl In Me.Controls
-
-                ' Example: children 30 and 40 high, stacked at 0 and 30, give 30-0+10 = 40, then
-                ' 70-30+10 = 50.
                 ah = Math.Max(ah, ctrl.Bottom - alc + 10)
                 aw = Math.Max(aw, ctrl.Width + 16)
                 alc += ctrl.Height

@@ -19,8 +19,7 @@ Module WebRequest
         Dim resReq As New resWebRequest
         Try
             Dim request As HttpWebRequest = CType(System.Net.WebRequest.Create(URL), HttpWebRequest)
-            ' 30000 ms is 30 seconds; it applies to getting both the request stream and the
-            ' response.
+            ' Applies to getting both the request stream and the response.
             request.Timeout = 30000
             request.Method = method
             request.AllowWriteStreamBuffering = True
@@ -29,7 +28,7 @@ Module WebRequest
             ' ignored.
             If request.Method = "POST" Then
                 request.ContentType = mContentType
-                ' ContentLength counts UTF-8 bytes, not characters: "a=ü" is 4 bytes.
+                ' ContentLength counts UTF-8 bytes, not characters.
                 Dim byteArray As Byte() = New UTF8Encoding().GetBytes(POSTdata)
                 request.ContentLength = byteArray.Length
                 Dim ds As Stream = request.GetRequestStream()

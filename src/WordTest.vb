@@ -602,8 +602,7 @@ Public Class WordTest
 
             mX += 1
         Next
-        ' This is a percentage of all questions, rounded to two decimals. For example, 7 correct
-        ' out of 20 shows "% 35".
+        ' This is a percentage of all questions, rounded to two decimals.
         txtScore.Text = "% " & Math.Round((doneCount / mySNL.SelectNodes("Words").Count) * 100, 2)
         txtScore.Visible = True
     End Sub
@@ -657,8 +656,7 @@ Public Class WordTest
 
                     ' Places option mX two per row on the odd rows 1 to 13. Even mX goes in text
                     ' column 2 and odd mX in text column 4, with each option's marker one column
-                    ' to the left. For example, mX = 5 gives row 5, column 4, marker column 3. The
-                    ' 14 options fill the 7 option rows exactly.
+                    ' to the left. The 14 options fill the 7 option rows exactly.
                     grRow = (Int(mX / 2) * 2) + 1
 
                     If mX Mod 2 = 0 Then
@@ -806,8 +804,7 @@ Public Class WordTest
 
             ' 482 is the sum of the fixed columns: left 11 + prev 130 + leftcurve 100 + rightcurve
             ' 100 + next 130 + right 11. The remainder goes to the label and the two spacer
-            ' columns. With a width of 800, scpWidth is 318, and each spacer gets (318 - 297) / 2
-            ' = 10.
+            ' columns.
             Dim scpWidth As Integer = FG_Picture.Width - fixedWidth
 
             Dim labelWidth As Integer = fullLabelWidth
@@ -857,7 +854,7 @@ Public Class WordTest
                 Dim R As Integer
                 For R = 1 To 13 Step 2
                     ' Seven option rows share the height left after the eight spacer rows of 5
-                    ' each. With a height of 250, each row gets (250 - 40) / 7 = 30.
+                    ' each.
                     .Rows(R).Height = (gTest.Height - (.Rows(0).Height * 8)) / 7
                 Next
 
