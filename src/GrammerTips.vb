@@ -3,12 +3,12 @@ Imports C1.Win.C1FlexGrid
 Public Class GrammerTips
 
     Private Sub GrammerTips_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        MainModule.AddLog("Grammar Tips GrammerTips_Disposed.")
+        AddLog("Grammar Tips GrammerTips_Disposed.")
         MainForm.Show()
     End Sub
 
     Private Sub GrammerTips_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        lbl_userName.Text = MainModule.mUserInfo.adi & " " & MainModule.mUserInfo.soyadi
+        lbl_userName.Text = mUserInfo.adi & " " & mUserInfo.soyadi
 
         With FG_Navigation
             .Styles.Add("level1")
